@@ -268,6 +268,24 @@ Public Class CrearBD
         tcom.CommandType = CommandType.Text
         tcom.Connection = dconex
         tcom.ExecuteNonQuery()
+        f = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `HORARIO` int(11) NOT NULL DEFAULT 0;"
+        tcom = New MySqlCommand
+        tcom.CommandText = f
+        tcom.CommandType = CommandType.Text
+        tcom.Connection = dconex
+        tcom.ExecuteNonQuery()
+        f = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `DEPARTAMENTO` int(11) NOT NULL DEFAULT 0;"
+        tcom = New MySqlCommand
+        tcom.CommandText = f
+        tcom.CommandType = CommandType.Text
+        tcom.Connection = dconex
+        tcom.ExecuteNonQuery()
+        f = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `seccion` int(11) NOT NULL DEFAULT 0;"
+        tcom = New MySqlCommand
+        tcom.CommandText = f
+        tcom.CommandType = CommandType.Text
+        tcom.Connection = dconex
+        tcom.ExecuteNonQuery()
 
         PB.Value = 30
         f = "CREATE TABLE `BELREZA`.`CONFIsoftware` (" & _
@@ -472,6 +490,12 @@ Public Class CrearBD
         tcom.ExecuteNonQuery()
 
         f = "ALTER TABLE `BELREZA`.`fichajes` ADD COLUMN `Accion` varchar(140) NULL DEFAULT NULL;"
+        tcom = New MySqlCommand
+        tcom.CommandText = f
+        tcom.CommandType = CommandType.Text
+        tcom.Connection = dconex
+        tcom.ExecuteNonQuery()
+        f = "ALTER TABLE `BELREZA`.`fichajes` ADD COLUMN `ES` varchar(40) NULL DEFAULT NULL;"
         tcom = New MySqlCommand
         tcom.CommandText = f
         tcom.CommandType = CommandType.Text

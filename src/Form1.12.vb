@@ -347,9 +347,6 @@ Partial Public Class Form1
                         reader2 = Nothing
                         DBCon2.Close()
                     End If
-                    Dim comando4 As New MySqlDataAdapter(comando)
-                    Dim ds4 As New DataSet
-                    comando4.Fill(ds4)
                 Loop
                 reader.Close()
                 reader = Nothing

@@ -105,7 +105,7 @@ Partial Public Class Form1
         End With
 
         With departamentos
-            .Text = "Department0s"
+            .Text = "Departamentos"
             .Label1.Text = "Codigo de Departamento"
             .Label2.Text = "Descripcion de Departamento"
 
@@ -686,7 +686,7 @@ Partial Public Class Form1
         ListBox1.Items.Add(start_Up(False))
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
 
     End Sub
 

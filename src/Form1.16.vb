@@ -656,6 +656,52 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
+        Dim nuevo As Boolean = False
+        Try
+
+            Dim aProcesses As Process() = Process.GetProcessesByName(np1.Text)
+            Dim proceso As Process
+            For Each proceso In aProcesses
+                Application.DoEvents()
+
+                Try
+
+                    nuevo = True
+                    vent1.Visible = True
+                    vent1.Text = Mid(soft1.Text, 1, 20)
+                Catch
+
+                End Try
+                Application.DoEvents()
+            Next
+        Catch
+
+        End Try
+        If nuevo = False Then
+
+            vent1.Visible = False
+            C1.Visible = False
+            tsoft1 = 0
+            ci1.Visible = False
+            aviso.TopMost = False
+            aviso.Hide()
+
+        End If
+
+    End Sub
+
+    Private Sub vent1_ButtonClick(sender As Object, e As EventArgs) Handles vent1.ButtonClick
+        For Each proceso As Process In Process.GetProcessesByName(np1.Text)
+            ShowWindow(proceso.MainWindowHandle.ToInt32, SW_RESTORE)
+        Next
+    End Sub
+
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
+        ComboBox1.Items.Clear()
+        EnumWindows(AddressOf fEnumWindowsCallBack, 0)
+    End Sub
+
     ''' <summary>
     ''' Polls whether program 2 is running. When it is, the tool shows its label. When it is not,
     ''' the tool clears the slot. A program that the user closes outside the tool is caught here

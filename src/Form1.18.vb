@@ -15,7 +15,7 @@ Partial Public Class Form1
             ' Only checks whether a process with this name, given without ".exe", is already
             ' running. If one is, the click does nothing, so this handler never starts a second
             ' copy.
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np10.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np10.Text)
                 Try
                     primera_vez = True
                 Catch
@@ -41,7 +41,7 @@ Partial Public Class Form1
         Dim primera_vez As Boolean = False
 
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np11.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np11.Text)
                 Try
                     primera_vez = True
                 Catch
@@ -65,7 +65,7 @@ Partial Public Class Form1
         Dim primera_vez As Boolean = False
 
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np12.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np12.Text)
                 Try
                     primera_vez = True
                 Catch
@@ -89,7 +89,7 @@ Partial Public Class Form1
         Dim primera_vez As Boolean = False
 
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np13.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np13.Text)
                 Try
                     primera_vez = True
                 Catch
@@ -114,7 +114,7 @@ Partial Public Class Form1
         Dim primera_vez As Boolean = False
 
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np14.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np14.Text)
                 Try
                     primera_vez = True
                 Catch
@@ -138,7 +138,7 @@ Partial Public Class Form1
         Dim primera_vez As Boolean = False
 
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np15.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np15.Text)
                 Try
                     primera_vez = True
                 Catch
@@ -162,7 +162,7 @@ Partial Public Class Form1
         Dim primera_vez As Boolean = False
 
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np16.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np16.Text)
                 Try
                     primera_vez = True
                 Catch
@@ -183,7 +183,7 @@ Partial Public Class Form1
         Try
             ' Every running process with this name is killed, with one log entry for each. If none
             ' is running, nothing is logged and the slot's controls stay as they are.
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np16.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np16.Text)
                 accion.Text = "Fin programa " & np16.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 ' The slot reset below runs inside the loop after Kill. If Kill throws, the Catch
@@ -207,7 +207,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c6.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np6.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np6.Text)
                 accion.Text = "Fin programa " & np6.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -227,7 +227,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c7.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np7.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np7.Text)
                 accion.Text = "Fin programa " & np7.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -247,7 +247,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c8.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np8.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np8.Text)
                 accion.Text = "Fin programa " & np8.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -267,7 +267,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c9.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np9.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np9.Text)
                 accion.Text = "Fin programa " & np9.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -287,7 +287,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c10.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np10.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np10.Text)
                 accion.Text = "Fin programa " & np10.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -307,7 +307,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c11.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np11.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np11.Text)
                 accion.Text = "Fin programa " & np11.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -327,7 +327,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c12.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np12.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np12.Text)
                 accion.Text = "Fin programa " & np12.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -347,7 +347,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c13.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np13.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np13.Text)
                 accion.Text = "Fin programa " & np13.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -367,7 +367,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c14.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np14.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np14.Text)
                 accion.Text = "Fin programa " & np14.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -387,7 +387,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c15.Click
         Try
-            For Each asc In System.Diagnostics.Process.GetProcessesByName(np15.Text)
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np15.Text)
                 accion.Text = "Fin programa " & np15.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 asc.Kill()
@@ -539,7 +539,7 @@ Partial Public Class Form1
         Try
             ' Kills every process named BELREZA, which can include this application itself. End then
             ' stops the program at once without raising FormClosing or FormClosed.
-            For Each asc In System.Diagnostics.Process.GetProcessesByName("BELREZA")
+            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName("BELREZA")
                 asc.Kill()
             Next
 

@@ -50,6 +50,7 @@ Partial Public Class Form1
         Catch ex As Exception
 
         End Try
+        comprobaridioma()
 
         Try
             Dim Fichero2 As FileStream

@@ -163,7 +163,7 @@ NCLASE:
             End If
             If Not pelnevex4 = "1" Then
 
-                soft5.Visible = False
+                soft4.Visible = False
                 Timer10.Enabled = False
             End If
             If Not pelnevex5 = "1" Then
@@ -221,6 +221,11 @@ NCLASE:
                 soft15.Visible = False
                 Timer21.Enabled = False
             End If
+            If Not pelnevex16 = "1" Then
+
+                soft16.Visible = False
+                Timer22.Enabled = False
+            End If
 
             seg_rest_Se.Text = seg_ses.Text
 
@@ -244,6 +249,8 @@ NCLASE:
                 BaseDeDatosToolStripMenuItem.Visible = True
                 FichajesToolStripMenuItem.Visible = True
                 UsuariosToolStripMenuItem.Visible = True
+                HorariosToolStripMenuItem.Visible = True
+                DepartamentosToolStripMenuItem.Visible = True
                 GroupBox8.Visible = True
                 est_Sis.Text = "Sistema Desbloqueado Administracion: Logeado: " & textcompro2.Text
 

@@ -267,7 +267,7 @@ Partial Public Class Form1
     Private Sub ComprobacionDeHuellasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComprobacionDeHuellasToolStripMenuItem.Click
         textcompro.Text = ""
         ' anotar_fichaje branches on tipo.
-        tipo = "Comprobacion"
+        tipo = "Comprobando"
         Dim result As String
         Dim huella As String = Nothing
         result = UserIdentify(huella)
@@ -395,12 +395,13 @@ Partial Public Class Form1
                 End If
                 DBCon.Open()
                 Dim ORD As New MySqlCommand()
-                ORD.CommandText = "INSERT INTO fichajes(codusuario,usuario, fecha,hora,accion) values(@codusuario,@usuario,@fecha,@hora,@accion)"
+                ORD.CommandText = "INSERT INTO fichajes(codusuario,usuario, fecha,hora,accion,ES) values(@codusuario,@usuario,@fecha,@hora,@accion,@es)"
                 ORD.Parameters.AddWithValue("@codusuario", x)
                 ORD.Parameters.AddWithValue("@usuario", textcompro2.Text)
                 ORD.Parameters.AddWithValue("@fecha", fecha2)
                 ORD.Parameters.AddWithValue("@hora", CStr(horaFichaje))
                 ORD.Parameters.AddWithValue("@accion", soft)
+                ORD.Parameters.AddWithValue("@es", sentido)
                 ORD.CommandType = CommandType.Text
                 ORD.Connection = DBCon
                 ORD.ExecuteNonQuery()

@@ -1,0 +1,36 @@
+# Sourced by start.sh and tests/run.sh: the MariaDB server, the working folder and the display the
+# program needs. REPO is the checkout's root.
+DB_PASSWORD=belreza
+DB_DIR=${BELREZA_DB_DIR:-$REPO/.db}
+export BELREZA_WORK=${BELREZA_WORK:-$REPO/run}
+WORK=$BELREZA_WORK
+
+db_up() { mysqladmin -h 127.0.0.1 -u root -p"$DB_PASSWORD" ping >/dev/null 2>&1; }
+
+if ! db_up; then
+  if [ ! -d "$DB_DIR/mysql" ]; then
+    mkdir -p "$DB_DIR"
+    mysql_install_db --datadir="$DB_DIR" --user=root --auth-root-authentication-method=normal >"$DB_DIR.log" 2>&1
+    FIRST=1
+  fi
+  mariadbd --datadir="$DB_DIR" --user=root --bind-address=127.0.0.1 --port=3306 \
+    --socket="$DB_DIR/mysqld.sock" --lower_case_table_names=1 --skip-log-bin >>"$DB_DIR.log" 2>&1 &
+  for i in $(seq 60); do [ -S "$DB_DIR/mysqld.sock" ] && break; sleep 1; done
+  if [ -n "$FIRST" ]; then
+    mysql -S "$DB_DIR/mysqld.sock" -u root -e "ALTER USER root@localhost IDENTIFIED VIA mysql_native_password USING PASSWORD('$DB_PASSWORD');"
+  fi
+  for i in $(seq 30); do db_up && break; sleep 1; done
+fi
+
+mkdir -p "$WORK/c:/infoBELREZA" "$WORK/c:/infoDSC" "$WORK/c:/Informes"
+# Windows finds a file whatever the case of its name; this file system does not. The code writes
+# PRUDSC_1.dp and reads pruDSC_1.dp (likewise _2, and c:\informes for c:\Informes): link the two names.
+for n in 1 2; do ln -sfn PRUDSC_$n.dp "$WORK/c:/infoBELREZA/pruDSC_$n.dp"; done
+[ -e "$WORK/c:/informes" ] || ln -s Informes "$WORK/c:/informes"
+export MONO_IOMAP=all
+export PATH="$REPO/stubs/path:$PATH"
+if [ -z "$DISPLAY" ]; then
+  Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  export DISPLAY=:77
+  sleep 1
+fi

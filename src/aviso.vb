@@ -1,0 +1,3 @@
+Public Class aviso
+
+End Class

@@ -1,0 +1,3 @@
+Public Class aviso_ses
+
+End Class

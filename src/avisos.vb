@@ -1,0 +1,15 @@
+Public Class aviso2 : Inherits aviso : End Class
+Public Class aviso3 : Inherits aviso : End Class
+Public Class aviso4 : Inherits aviso : End Class
+Public Class aviso5 : Inherits aviso : End Class
+Public Class aviso6 : Inherits aviso : End Class
+Public Class aviso7 : Inherits aviso : End Class
+Public Class aviso8 : Inherits aviso : End Class
+Public Class aviso9 : Inherits aviso : End Class
+Public Class aviso10 : Inherits aviso : End Class
+Public Class aviso11 : Inherits aviso : End Class
+Public Class aviso12 : Inherits aviso : End Class
+Public Class aviso13 : Inherits aviso : End Class
+Public Class aviso14 : Inherits aviso : End Class
+Public Class aviso15 : Inherits aviso : End Class
+Public Class aviso16 : Inherits aviso : End Class

@@ -1,0 +1,124 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class fichtotal
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.fechalistadosemp1 = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.fechalistadosemp2 = New System.Windows.Forms.DateTimePicker()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.DataGrid4 = New System.Windows.Forms.DataGridView()
+        CType(Me.DataGrid4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(47, 13)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Desde el"
+        '
+        'fechalistadosemp1
+        '
+        Me.fechalistadosemp1.CustomFormat = "yyyy-MM-dd"
+        Me.fechalistadosemp1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.fechalistadosemp1.Location = New System.Drawing.Point(12, 31)
+        Me.fechalistadosemp1.Name = "fechalistadosemp1"
+        Me.fechalistadosemp1.Size = New System.Drawing.Size(100, 20)
+        Me.fechalistadosemp1.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(124, 15)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(45, 13)
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "Hasta el"
+        '
+        'fechalistadosemp2
+        '
+        Me.fechalistadosemp2.CustomFormat = "yyyy-MM-dd"
+        Me.fechalistadosemp2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.fechalistadosemp2.Location = New System.Drawing.Point(124, 31)
+        Me.fechalistadosemp2.Name = "fechalistadosemp2"
+        Me.fechalistadosemp2.Size = New System.Drawing.Size(100, 20)
+        Me.fechalistadosemp2.TabIndex = 3
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(236, 26)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(90, 30)
+        Me.Button1.TabIndex = 4
+        Me.Button1.Text = "Buscar"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(332, 26)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(110, 30)
+        Me.Button2.TabIndex = 5
+        Me.Button2.Text = "Exportar a Excel"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'DataGrid4
+        '
+        Me.DataGrid4.AllowUserToAddRows = False
+        Me.DataGrid4.AllowUserToDeleteRows = False
+        Me.DataGrid4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGrid4.Location = New System.Drawing.Point(12, 67)
+        Me.DataGrid4.Name = "DataGrid4"
+        Me.DataGrid4.ReadOnly = True
+        Me.DataGrid4.Size = New System.Drawing.Size(760, 360)
+        Me.DataGrid4.TabIndex = 6
+        '
+        'fichtotal
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(784, 439)
+        Me.Controls.Add(Me.DataGrid4)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.fechalistadosemp2)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.fechalistadosemp1)
+        Me.Controls.Add(Me.Label1)
+        Me.Name = "fichtotal"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Listado de Fichajes Totales"
+        CType(Me.DataGrid4, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents fechalistadosemp1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents fechalistadosemp2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents DataGrid4 As System.Windows.Forms.DataGridView
+End Class

@@ -1,0 +1,164 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: one UI thread with its own message loop, where BELREZA's default forms live;
+''' actions that answer the dialogs the program opens; the database; and, as Sub Main, the first start
+''' run in a child process (its CrearBD ends the process with End).
+''' </summary>
+Public Module Ayuda
+    Public Const Clave As String = "belreza"
+    Private hilo As Threading.Thread
+    Private puente As Control
+    Private WithEvents reloj As Timer
+    Private pendientes As New List(Of KeyValuePair(Of Func(Of Boolean), Action))
+    Public Errores As New List(Of Exception)
+
+    ''' <summary>The program's default forms (My.Forms of BELREZA).</summary>
+    Friend ReadOnly Property F As BELREZA.My.MyProject.MyForms
+        Get
+            Return BELREZA.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Runs the action on the UI thread and waits; an error thrown there, or left unhandled
+    ''' by a form's handler while it ran, is thrown here.</summary>
+    Public Sub UI(ByVal accion As Action)
+        If hilo Is Nothing Then
+            Dim listo As New Threading.ManualResetEvent(False)
+            hilo = New Threading.Thread(Sub()
+                                            AddHandler Application.ThreadException, Sub(s, e) Errores.Add(e.Exception)
+                                            puente = New Control
+                                            Dim h = puente.Handle
+                                            reloj = New Timer With {.Interval = 100, .Enabled = True}
+                                            listo.Set()
+                                            Application.Run()
+                                        End Sub)
+            hilo.SetApartmentState(Threading.ApartmentState.STA)
+            hilo.IsBackground = True
+            hilo.Start()
+            listo.WaitOne()
+        End If
+        Errores.Clear()
+        Dim fallo As Exception = Nothing
+        puente.Invoke(Sub()
+                          Try
+                              accion()
+                              Application.DoEvents()
+                          Catch ex As Exception
+                              fallo = ex
+                          End Try
+                      End Sub)
+        If fallo Is Nothing AndAlso Errores.Count > 0 Then fallo = Errores(0)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.ToString, fallo)
+    End Sub
+
+    ''' <summary>Once the condition holds (checked every 100 ms on the UI thread, also inside a modal
+    ''' dialog's loop), runs the action once.</summary>
+    Public Sub Cuando(ByVal condicion As Func(Of Boolean), ByVal accion As Action)
+        SyncLock pendientes
+            pendientes.Add(New KeyValuePair(Of Func(Of Boolean), Action)(condicion, accion))
+        End SyncLock
+    End Sub
+
+    Private Sub reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles reloj.Tick
+        Dim listos As KeyValuePair(Of Func(Of Boolean), Action)()
+        SyncLock pendientes
+            listos = pendientes.Where(Function(p) p.Key.Invoke()).ToArray
+            listos.ToList.ForEach(Sub(p) pendientes.Remove(p))
+        End SyncLock
+        ' Each action runs from a timer of its own, so that one which opens a modal dialog does not
+        ' stop this one from answering that dialog.
+        For Each p In listos
+            Dim una As New Timer With {.Interval = 1}
+            AddHandler una.Tick, Sub()
+                                     una.Stop()
+                                     p.Value.Invoke()
+                                 End Sub
+            una.Start()
+        Next
+    End Sub
+
+    ''' <summary>The open dialog whose class name holds this text (MsgBox, InputBox), or Nothing.</summary>
+    Public Function Dialogo(ByVal tipo As String) As Form
+        For Each f As Form In Application.OpenForms
+            If f.GetType.Name.Contains(tipo) AndAlso f.Visible Then Return f
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Answers the next MsgBox with its first button (OK / Si) and keeps its text.</summary>
+    Public Sub AceptarMensaje(Optional ByVal texto As List(Of String) = Nothing)
+        Cuando(Function() Dialogo("MessageBox") IsNot Nothing,
+               Sub()
+                   Dim d = Dialogo("MessageBox")
+                   If texto IsNot Nothing Then texto.Add(String.Join(" ", Todos(d).Select(Function(c) c.Text)))
+                   Todos(d).OfType(Of Button).First.PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Types the answer into the next InputBox and accepts it.</summary>
+    Public Sub ResponderInputBox(ByVal respuesta As String)
+        Cuando(Function() Dialogo("InputBox") IsNot Nothing,
+               Sub()
+                   Dim d = Dialogo("InputBox")
+                   Todos(d).OfType(Of TextBox).First.Text = respuesta
+                   d.AcceptButton.PerformClick()
+               End Sub)
+    End Sub
+
+    Public Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
+    End Function
+
+    ''' <summary>First value of the query on the BELREZA database, with @p0, @p1 ... as parameters.</summary>
+    Public Function Valor(ByVal sql As String, ParamArray ByVal p() As Object) As Object
+        Using con As New MySqlConnection("server=localhost;uid=root;password=" & Clave & ";database=BELREZA")
+            con.Open()
+            Dim cmd As New MySqlCommand(sql, con)
+            For i = 0 To p.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, p(i))
+            Next
+            Return cmd.ExecuteScalar
+        End Using
+    End Function
+
+    ''' <summary>Runs this test program as a child in the working folder; returns its output.</summary>
+    Public Function Hijo(ByVal modo As String) As String
+        Dim inicio As New ProcessStartInfo("mono", """" & GetType(Ayuda).Assembly.Location & """ " & modo) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = Directory.GetCurrentDirectory}
+        Using p = Process.Start(inicio)
+            Dim salida = p.StandardOutput.ReadToEndAsync
+            If Not p.WaitForExit(180000) Then p.Kill()
+            Return salida.Result
+        End Using
+    End Function
+
+    ''' <summary>The child: "primer-arranque" starts the program on a clean folder and answers the
+    ''' registration window with the trial and Crear BD with this machine's server; "estado" starts it
+    ''' and prints Label18 and whether Button1 is enabled.</summary>
+    Public Sub Main(ByVal args() As String)
+        reloj = New Timer With {.Interval = 100, .Enabled = True}
+        Dim f1 = F.Form1
+        If args(0) = "primer-arranque" Then
+            Cuando(Function() F.registro.Visible,
+                   Sub()
+                       F.registro.email.Text = "ana@example.com"
+                       F.registro.Button3.PerformClick()
+                   End Sub)
+            Cuando(Function() F.CrearBD.Visible,
+                   Sub()
+                       F.CrearBD.serv.Text = "localhost"
+                       F.CrearBD.pass.Text = Clave
+                       AceptarMensaje()
+                       F.CrearBD.Button1.PerformClick()
+                   End Sub)
+        Else
+            Cuando(Function() f1.Visible,
+                   Sub()
+                       Console.WriteLine(f1.Label18.Text & "|" & f1.Button1.Enabled)
+                       Environment.Exit(0)
+                   End Sub)
+        End If
+        Application.Run(f1)
+    End Sub
+End Module
