@@ -30,7 +30,8 @@ for n in 1 2; do ln -sfn PRUDSC_$n.dp "$WORK/c:/infoBELREZA/pruDSC_$n.dp"; done
 export MONO_IOMAP=all
 export PATH="$REPO/stubs/path:$PATH"
 if [ -z "$DISPLAY" ]; then
-  Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-  export DISPLAY=:77
+  n=77; while [ -e /tmp/.X$n-lock ]; do n=$((n+1)); done
+  Xvfb :$n -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  export DISPLAY=:$n
   sleep 1
 fi

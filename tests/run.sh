@@ -7,7 +7,8 @@ dotnet build "$REPO/tests/BELREZA.Tests/BELREZA.Tests.vbproj" -nologo -v q -clp:
 RUNNER=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)
 export XUNIT="$RUNNER/xunit.console.exe"
 export TESTS="$REPO/tests/BELREZA.Tests/bin/Debug/net48/BELREZA.Tests.exe"
-cd "$WORK" && mono "$XUNIT" "$TESTS" -noshadow -parallel none -xml "$WORK/results.xml" "$@"
+rm -f "$WORK/results.xml"
+cd "$WORK" && mono "$XUNIT" "$TESTS" -noshadow -appdomains denied -parallel none -xml "$WORK/results.xml" "$@"
 python3 - "$WORK/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 try:

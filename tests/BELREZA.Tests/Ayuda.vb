@@ -125,9 +125,10 @@ Public Module Ayuda
     ''' <summary>Runs this test program as a child in the working folder; returns its output.</summary>
     Public Function Hijo(ByVal modo As String) As String
         Dim inicio As New ProcessStartInfo("mono", """" & GetType(Ayuda).Assembly.Location & """ " & modo) With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = Directory.GetCurrentDirectory}
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = Directory.GetCurrentDirectory}
         Using p = Process.Start(inicio)
             Dim salida = p.StandardOutput.ReadToEndAsync
+            p.StandardError.ReadToEndAsync()
             If Not p.WaitForExit(180000) Then p.Kill()
             Return salida.Result
         End Using
