@@ -576,7 +576,7 @@ conectar:
         PB2.Value = use
         Timer4.Enabled = True
         Timer2.Enabled = True
-        Button1.Enabled = True
+        Button1.Enabled = Not (dia > 30 Or dia < 0)
 
         ListBox1.Items.Add(start_Up(True))
 

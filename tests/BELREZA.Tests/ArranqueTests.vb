@@ -15,4 +15,37 @@ Public Class ArranqueTests
                Assert.True(F.Form1.Button1.Enabled)
            End Sub)
     End Sub
+
+    ''' <summary>J1's refusals: "Version de Prueba" with no e-mail, "Activar" with a wrong serial.</summary>
+    <Fact>
+    Public Sub Registro_rechaza_correo_vacio_y_serie_erronea()
+        UI(Sub()
+               With F.registro
+                   .Show()
+                   .email.Text = ""
+                   .Button3.PerformClick()
+                   Assert.True(.Label15.Visible)
+                   .email.Text = "ana@example.com"
+                   .registradoa.Text = "Ana"
+                   .nserie.Text = "0000-ERRONEA"
+                   .Button1.PerformClick()
+                   Assert.True(.Label17.Visible)
+                   .Hide()
+               End With
+               F.Form1.Show()
+           End Sub)
+        Assert.Equal("", File.ReadAllText("c:/infoBELREZA/rDSC4.dp"))
+    End Sub
+
+    ''' <summary>J1: a trial started more than 30 days ago disables Button1 and Button2.</summary>
+    <Fact>
+    Public Sub Prueba_caducada_bloquea_los_botones()
+        Dim copia = Path.Combine(Path.GetTempPath, "belreza-" & Guid.NewGuid.ToString)
+        Directory.CreateDirectory(copia & "/c:/infoBELREZA")
+        For Each fichero In Directory.GetFiles("c:/infoBELREZA")
+            File.Copy(fichero, copia & "/c:/infoBELREZA/" & Path.GetFileName(fichero))
+        Next
+        File.WriteAllText(copia & "/c:/infoBELREZA/pruDSC_2.dp", Now.Date.AddDays(-40).ToString)
+        Assert.Equal("Fin de periodo de prueba.|False", Hijo("estado", copia).Trim)
+    End Sub
 End Class

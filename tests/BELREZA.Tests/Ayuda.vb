@@ -122,10 +122,10 @@ Public Module Ayuda
         End Using
     End Function
 
-    ''' <summary>Runs this test program as a child in the working folder; returns its output.</summary>
-    Public Function Hijo(ByVal modo As String) As String
+    ''' <summary>Runs this test program as a child in the working folder (or another); returns its output.</summary>
+    Public Function Hijo(ByVal modo As String, Optional ByVal carpeta As String = Nothing) As String
         Dim inicio As New ProcessStartInfo("mono", """" & GetType(Ayuda).Assembly.Location & """ " & modo) With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = Directory.GetCurrentDirectory}
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = If(carpeta, Directory.GetCurrentDirectory)}
         Using p = Process.Start(inicio)
             Dim salida = p.StandardOutput.ReadToEndAsync
             p.StandardError.ReadToEndAsync()
@@ -154,7 +154,7 @@ Public Module Ayuda
                        F.CrearBD.Button1.PerformClick()
                    End Sub)
         Else
-            Cuando(Function() f1.Visible,
+            Cuando(Function() f1.Visible AndAlso f1.checkbd.Text.EndsWith("Ok"),
                    Sub()
                        Console.WriteLine(f1.Label18.Text & "|" & f1.Button1.Enabled)
                        Environment.Exit(0)
