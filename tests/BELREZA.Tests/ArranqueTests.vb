@@ -40,12 +40,27 @@ Public Class ArranqueTests
     ''' <summary>J1: a trial started more than 30 days ago disables Button1 and Button2.</summary>
     <Fact>
     Public Sub Prueba_caducada_bloquea_los_botones()
+        Dim copia = CopiaDeTrabajo()
+        File.WriteAllText(copia & "/c:/infoBELREZA/pruDSC_2.dp", Now.Date.AddDays(-40).ToString)
+        Assert.Equal("Fin de periodo de prueba.|False", Hijo("estado", copia).Trim)
+    End Sub
+
+    ''' <summary>J2: "Solo Memorizar Password" saves the connection files and creates nothing.</summary>
+    <Fact>
+    Public Sub CrearBD_solo_memoriza_el_servidor()
+        Dim copia = CopiaDeTrabajo()
+        Hijo("memorizar", copia)
+        Assert.Equal("127.0.0.1", File.ReadAllText(copia & "/c:/infoBELREZA/SMR.DP"))
+        Assert.Equal(Clave, File.ReadAllText(copia & "/c:/infoBELREZA/PMR.DP"))
+    End Sub
+
+    ''' <summary>A copy of the working folder's program files, for a child that changes them.</summary>
+    Private Function CopiaDeTrabajo() As String
         Dim copia = Path.Combine(Path.GetTempPath, "belreza-" & Guid.NewGuid.ToString)
         Directory.CreateDirectory(copia & "/c:/infoBELREZA")
         For Each fichero In Directory.GetFiles("c:/infoBELREZA")
             File.Copy(fichero, copia & "/c:/infoBELREZA/" & Path.GetFileName(fichero))
         Next
-        File.WriteAllText(copia & "/c:/infoBELREZA/pruDSC_2.dp", Now.Date.AddDays(-40).ToString)
-        Assert.Equal("Fin de periodo de prueba.|False", Hijo("estado", copia).Trim)
-    End Sub
+        Return copia
+    End Function
 End Class

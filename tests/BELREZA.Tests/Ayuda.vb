@@ -135,8 +135,9 @@ Public Module Ayuda
     End Function
 
     ''' <summary>The child: "primer-arranque" starts the program on a clean folder and answers the
-    ''' registration window with the trial and Crear BD with this machine's server; "estado" starts it
-    ''' and prints Label18 and whether Button1 is enabled.</summary>
+    ''' registration window with the trial and Crear BD with this machine's server; "memorizar" only
+    ''' saves a new server and password through Crear BD; "estado" starts it and prints Label18 and
+    ''' whether Button1 is enabled.</summary>
     Public Sub Main(ByVal args() As String)
         reloj = New Timer With {.Interval = 100, .Enabled = True}
         Dim f1 = F.Form1
@@ -152,6 +153,19 @@ Public Module Ayuda
                        F.CrearBD.pass.Text = Clave
                        AceptarMensaje()
                        F.CrearBD.Button1.PerformClick()
+                   End Sub)
+        ElseIf args(0) = "memorizar" Then
+            Cuando(Function() f1.Visible AndAlso f1.checkbd.Text.EndsWith("Ok"),
+                   Sub()
+                       Cuando(Function() F.CrearBD.Visible,
+                              Sub()
+                                  F.CrearBD.CheckBox1.Checked = True
+                                  F.CrearBD.serv.Text = "127.0.0.1"
+                                  F.CrearBD.pass.Text = Clave
+                                  AceptarMensaje()
+                                  F.CrearBD.Button1.PerformClick()
+                              End Sub)
+                       f1.CrearBaseDeDatosToolStripMenuItem.PerformClick()
                    End Sub)
         Else
             Cuando(Function() f1.Visible AndAlso f1.checkbd.Text.EndsWith("Ok"),
