@@ -15,9 +15,9 @@ Public Class altausuario
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        ' The form is hidden, not closed, so its instance and field values survive until shown
-        ' again.
-        Me.Hide()
+        ' Close on a form shown with ShowDialog only hides it, so its instance and field values
+        ' survive until shown again (Hide would leave Form1 disabled under Mono).
+        Me.Close()
         Form1.Show()
         Form1.Focus()
     End Sub

@@ -231,11 +231,12 @@ Public Class listusu
     End Sub
 
     ''' <summary>
-    ''' Hide keeps the form instance alive rather than disposing it. Showing it again brings back
-    ''' the last loaded user and the same lock state.
+    ''' Close on a form shown with ShowDialog keeps the instance alive rather than disposing it
+    ''' (Hide would leave Form1 disabled under Mono). Showing it again brings back the last loaded
+    ''' user and the same lock state.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Hide()
+        Me.Close()
 
     End Sub
 
