@@ -106,7 +106,7 @@ Partial Public Class Form1
                 cmd.Parameters.AddWithValue("@fecha2", .fechalistados2.Text)
             Else
                 cmd.CommandText = "SELECT usuario,fecha,hora,ES FROM fichajes where (codusuario = @codusuario)and (fecha between @fecha1 And @fecha2)"
-                cmd.Parameters.AddWithValue("@codusuario", CStr(.usuarioslistados.SelectedIndex))
+                cmd.Parameters.AddWithValue("@codusuario", Split(.usuarioslistados.Text, " - ")(0))
                 cmd.Parameters.AddWithValue("@fecha1", .fechalistados1.Text)
                 cmd.Parameters.AddWithValue("@fecha2", .fechalistados2.Text)
             End If
@@ -137,7 +137,7 @@ Partial Public Class Form1
                 cmd2.Parameters.AddWithValue("@fecha2", .fechalistados2.Text)
             Else
                 cmd2.CommandText = "SELECT usuario,fecha,hora,ES FROM fichajes where (codusuario = @codusuario)and (fecha between @fecha1 And @fecha2)"
-                cmd2.Parameters.AddWithValue("@codusuario", CStr(.usuarioslistados.SelectedIndex))
+                cmd2.Parameters.AddWithValue("@codusuario", Split(.usuarioslistados.Text, " - ")(0))
                 cmd2.Parameters.AddWithValue("@fecha1", .fechalistados1.Text)
                 cmd2.Parameters.AddWithValue("@fecha2", .fechalistados2.Text)
             End If

@@ -387,10 +387,9 @@ Partial Public Class Form1
 
                 COM.Connection = DBCon
                 COM.CommandText = ("SELECT * FROM fichajes where (codusuario = @codusuario) and (fecha between @fecha1 And @fecha2)")
-                ' The user code sent is the list position. Index 0 is the placeholder refused
-                ' above, and the order of usuariosempa must match the codusuario values stored in
-                ' fichajes.
-                COM.Parameters.AddWithValue("@codusuario", CStr(.usuariosempa.SelectedIndex))
+                ' The user code sent is the id before " - " in the chosen entry. Index 0 is the
+                ' placeholder refused above.
+                COM.Parameters.AddWithValue("@codusuario", Split(.usuariosempa.Text, " - ")(0))
                 COM.Parameters.AddWithValue("@fecha1", .fechalistadosemp1.Text)
                 COM.Parameters.AddWithValue("@fecha2", .fechalistadosemp2.Text)
 
@@ -494,7 +493,7 @@ Partial Public Class Form1
 
 
                         COM3.CommandText = ("INSERT INTO `" & nom & "`(codusuario,usuario,fecha,entrada,salida, horas_trabajadas) values(@codusuario,@usuario,@fecha,@entrada,@salida, @horas)")
-                        COM3.Parameters.AddWithValue("@codusuario", CStr(.usuariosempa.SelectedIndex))
+                        COM3.Parameters.AddWithValue("@codusuario", Split(.usuariosempa.Text, " - ")(0))
                         COM3.Parameters.AddWithValue("@usuario", username2)
                         COM3.Parameters.AddWithValue("@fecha", fecha2)
                         COM3.Parameters.AddWithValue("@entrada", CStr(resta1))
