@@ -11,7 +11,7 @@ Partial Public Class Form1
 
         ' Rebuilds temporalinc with one employee's absences in the chosen date range, shows it in
         ' DataGrid4 and writes the summed hours to thoras. Index 0 of usuariosempa is the prompt
-        ' entry, not a user; any other index is itself used as the user code below.
+        ' entry, not a user; any other entry starts with the user code ("id - nombre").
         If Listadoinci.usuariosempa.SelectedIndex = 0 Then
             Select Case idioma
                 Case 0
@@ -128,9 +128,7 @@ Partial Public Class Form1
             ' BETWEEN includes both end dates. The bounds are passed as the raw text of the two
             ' date boxes.
             comando.CommandText = "SELECT * FROM incidencias where (codusuario = @codusuario) and (fecha between @fecha1 And @fecha2)"
-            ' The user code is the list position, so usuariosempa must list users in code order
-            ' with the prompt at 0.
-            comando.Parameters.AddWithValue("@codusuario", CStr(Listadoinci.usuariosempa.SelectedIndex))
+            comando.Parameters.AddWithValue("@codusuario", CStr(Val(Listadoinci.usuariosempa.Text)))
             comando.Parameters.AddWithValue("@fecha1", Listadoinci.fechalistadosemp1.Text)
             comando.Parameters.AddWithValue("@fecha2", Listadoinci.fechalistadosemp2.Text)
             comando.CommandType = CommandType.Text
@@ -189,9 +187,8 @@ Partial Public Class Form1
 
                 comando = New MySqlCommand
                 comando.CommandText = sqlstr7
-                ' Stored as the same list position used to filter, not as a value read from the
-                ' row.
-                comando.Parameters.AddWithValue("@codusuario", CStr(Listadoinci.usuariosempa.SelectedIndex))
+                ' Stored as the same user code used to filter, not as a value read from the row.
+                comando.Parameters.AddWithValue("@codusuario", CStr(Val(Listadoinci.usuariosempa.Text)))
                 comando.Parameters.AddWithValue("@usuario", usuario)
                 ' CStr formats dates and times in the current culture, so the text in temporalinc
                 ' follows the machine's regional settings.
