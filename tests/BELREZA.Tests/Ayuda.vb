@@ -137,7 +137,8 @@ Public Module Ayuda
     ''' <summary>The child: "primer-arranque" starts the program on a clean folder and answers the
     ''' registration window with the trial and Crear BD with this machine's server; "memorizar" only
     ''' saves a new server and password through Crear BD; "estado" starts it and prints Label18 and
-    ''' whether Button1 is enabled.</summary>
+    ''' whether Button1 is enabled; "pulsar X" starts it, clicks Form1's button or menu item X (or
+    ''' closes the window for "Close") and answers its question with Si.</summary>
     Public Sub Main(ByVal args() As String)
         reloj = New Timer With {.Interval = 100, .Enabled = True}
         Dim f1 = F.Form1
@@ -166,6 +167,13 @@ Public Module Ayuda
                                   F.CrearBD.Button1.PerformClick()
                               End Sub)
                        f1.CrearBaseDeDatosToolStripMenuItem.PerformClick()
+                   End Sub)
+        ElseIf args(0) = "pulsar" Then
+            Cuando(Function() f1.Visible AndAlso f1.Enabled,
+                   Sub()
+                       AceptarMensaje()
+                       f1.GroupBox6.Visible = True ' the kiosk panel, as an administrator's session shows it
+                       If args(1) = "Close" Then f1.Close() Else f1.GetType.GetProperty(args(1), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f1).PerformClick()
                    End Sub)
         Else
             Cuando(Function() f1.Visible AndAlso f1.checkbd.Text.EndsWith("Ok"),
