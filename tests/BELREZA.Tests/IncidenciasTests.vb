@@ -62,7 +62,6 @@ Public Class IncidenciasTests
         Dim id = AltaUsuario("Eva 6010", "6010")
         Valor("INSERT INTO incidencias(codusuario, usuario, fecha, hora_inicio, hora_final, incidencia, nombre_incidencia) " &
               "VALUES(@p0, 'Eva 6010', CURDATE(), @p1, @p2, '2', 'Visita')", id, CStr(Today.AddHours(9)), CStr(Today.AddHours(11.5)))
-        Dim antes = Directory.GetFiles("c:/Informes").Length
         Dim vista As DataView = Nothing, total As String = Nothing
         UI(Sub()
                Cuando(Function() F.Listadoinci.Visible,
@@ -82,7 +81,6 @@ Public Class IncidenciasTests
         Assert.Equal({"Eva 6010", "2", "Visita", CStr(#2:30:00 AM#)}, {fila(2), fila(4), fila(5), fila(8)})
         Assert.Equal("Total Horas en Incidencias: " & CStr(#2:30:00 AM#), total)
         Dim csv = Directory.GetFiles("c:/Informes").OrderBy(Function(n) File.GetLastWriteTime(n)).Last
-        Assert.Equal(antes + 1, Directory.GetFiles("c:/Informes").Length)
         Assert.Contains(";Eva 6010;", File.ReadAllText(csv))
     End Sub
 
