@@ -1,0 +1,165 @@
+''' <summary>J22-J25: configuracion and the console, the backup and the database drop, the about box,
+''' help and registration, the status panel and the tray.</summary>
+<Collection("BELREZA")>
+Public Class DialogosEstadoTests
+
+    ''' <summary>Answers the next InputBox. Under Mono it is a plain Form (with a TextBox and an
+    ''' AcceptButton), which Ayuda.ResponderInputBox does not find by its class name.</summary>
+    Private Shared Sub Responder(ByVal respuesta As String)
+        Dim caja As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(
+                                        Function(f) f.GetType Is GetType(Form) AndAlso f.Visible AndAlso f.AcceptButton IsNot Nothing)
+        Cuando(Function() caja() IsNot Nothing,
+               Sub()
+                   Todos(caja()).OfType(Of TextBox).First.Text = respuesta
+                   caja().AcceptButton.PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Accepts the next MsgBox and keeps its text: Mono's MessageBoxForm paints it (field
+    ''' msgbox_text) instead of showing it in a control.</summary>
+    Private Shared Sub Aceptar(ByVal texto As List(Of String))
+        Cuando(Function() Dialogo("MessageBox") IsNot Nothing,
+               Sub()
+                   Dim d = Dialogo("MessageBox")
+                   texto.Add(d.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
+                   Todos(d).OfType(Of Button).First.PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>J22: Button25's configuracion keeps CheckBox1 as the identificaciones setting and
+    ''' CheckBox2 as Form1's CheckBox1; Ver Consola shows the button that opens consola with the hour
+    ''' code, and a wrong code is refused.</summary>
+    <Fact>
+    Public Sub Configuracion_y_consola()
+        AltaUsuario("Hugo 9500", "9500", admin:=True)
+        Entrar("9500")
+        Dim log As String = Nothing, ajustes As String = Nothing
+        UI(Sub()
+               Cuando(Function() F.configuracion.Visible,
+                      Sub()
+                          F.configuracion.CheckBox1.Checked = True
+                          F.configuracion.CheckBox2.Checked = True
+                          ajustes = BELREZA.My.MySettings.Default.identificaciones & BELREZA.My.MySettings.Default.Hamster2.ToString & F.Form1.CheckBox1.Checked
+                          F.configuracion.CheckBox1.Checked = False
+                          F.configuracion.CheckBox2.Checked = False
+                          F.configuracion.Close()
+                      End Sub)
+               F.Form1.Button25.PerformClick()
+               F.Form1.VerConsolaToolStripMenuItem.PerformClick()
+               Assert.True(F.Form1.ToolStripSplitButton1.Visible)
+               Responder("0")
+               F.Form1.ToolStripSplitButton1.PerformButtonClick()
+               Assert.Equal("Codigo de Acceso a Consola Erroneo", F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1))
+               ' The code the program asks for: the date and hour, without "/", in hexadecimal.
+               Responder(Hex(Replace$(Now.Date & Now.Hour, "/", "")))
+               Cuando(Function() F.consola.Visible,
+                      Sub()
+                          log = F.consola.TextBox2.Text
+                          F.consola.Close()
+                      End Sub)
+               F.Form1.ToolStripSplitButton1.PerformButtonClick()
+               F.Form1.ToolStripSplitButton1.Visible = False
+           End Sub)
+        Salir()
+        Assert.Equal("1CheckedTrue", ajustes)
+        Assert.Equal("0", BELREZA.My.MySettings.Default.identificaciones)
+        Assert.Contains("Consola Iniciada", log)
+    End Sub
+
+    ''' <summary>J23: Button22's copia dumps BELREZA into the named file and says where; Button23 drops
+    ''' the database only with the confirmation code. The database is then restored from that copy.</summary>
+    <Fact>
+    Public Sub Copia_y_eliminar_base()
+        AltaUsuario("Hugo 9501", "9501", admin:=True)
+        Entrar("9501")
+        Dim dicho As New List(Of String), copia = "c:/Informes/h9b-copia.sql"
+        UI(Sub()
+               Cuando(Function() F.copia.Visible,
+                      Sub()
+                          F.copia.TextBox1.Text = "c:\Informes\h9b-copia.sql"
+                          Aceptar(dicho)
+                          F.copia.Button1.PerformClick()
+                          F.copia.Close()
+                      End Sub)
+               F.Form1.Button22.PerformClick()
+               Responder("0")
+               F.Form1.Button23.PerformClick()
+               Assert.Equal("Identificacion Erronea", F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1))
+           End Sub)
+        Assert.Contains("c:\Informes\h9b-copia.sql", dicho(0))
+        Assert.Contains("'9501'", File.ReadAllText(copia))
+        Try
+            ' After the drop the code deletes the fingerprint file, which this machine has not.
+            Dim e = Assert.ThrowsAny(Of Exception)(Sub() UI(Sub()
+                                                                 Responder(F.inicio.nserie.Text)
+                                                                 F.Form1.Button23.PerformClick()
+                                                             End Sub))
+            Assert.IsType(Of FileNotFoundException)(e.InnerException)
+            Assert.ThrowsAny(Of MySqlException)(Function() Valor("SELECT 1"))
+        Finally
+            Dim mysql = Process.Start(New ProcessStartInfo("mysql", "--protocol=tcp -h localhost -u root -p" & Clave &
+                                      " -e ""CREATE DATABASE IF NOT EXISTS BELREZA;" & vbLf & "USE BELREZA;" & vbLf & "source " & Path.GetFullPath(copia) & """") With {.UseShellExecute = False})
+            mysql.WaitForExit()
+        End Try
+        Salir()
+        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM usuarios WHERE n_tarjeta = '9501'"))
+    End Sub
+
+    ''' <summary>J24: the about box shows the versions Form1_Load set; Ayuda asks for the help file;
+    ''' Registrar opens registro with the trial button off.</summary>
+    <Fact>
+    Public Sub Acerca_ayuda_y_registrar()
+        Dim visto As String = Nothing, prueba As Boolean = True, dicho As New List(Of String)
+        UI(Sub()
+               Cuando(Function() F.acercade.Visible,
+                      Sub()
+                          visto = F.acercade.version.Text & " " & F.acercade.versiondb.Text & " " & F.acercade.nserie.Text
+                          F.acercade.Close()
+                      End Sub)
+               F.Form1.AcercaDeDCPRetailToolStripMenuItem1.PerformClick()
+               Aceptar(dicho)
+               F.Form1.AyudaToolStripMenuItem.PerformClick()
+               Cuando(Function() F.registro.Visible,
+                      Sub()
+                          prueba = F.registro.Button3.Enabled
+                          F.registro.DialogResult = DialogResult.Cancel
+                          F.registro.Button3.Enabled = True
+                      End Sub)
+               F.Form1.RegistrarDCPRetailToolStripMenuItem.PerformClick()
+               ' registro hides Form1 while it is open, and only its own buttons show it again.
+               F.Form1.Show()
+           End Sub)
+        Assert.Equal("1.16 1.18b " & F.inicio.nserie.Text, visto)
+        Assert.Contains("Ayuda DCP Retail.chm", dicho(0))
+        Assert.False(prueba)
+    End Sub
+
+    ''' <summary>J25: Timer4 runs the clock; a double-click on the event list clears it for an
+    ''' administrator only; the tray's Restaurar hides and shows the window.</summary>
+    <Fact>
+    Public Sub Reloj_eventos_y_bandeja()
+        Dim dobleClic = Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Form1.ListBox1, {EventArgs.Empty})
+        UI(Sub() F.Form1.hora.Text = "")
+        Threading.Thread.Sleep(1500)
+        UI(Sub()
+               Assert.InRange(CDate(F.Form1.hora.Text), Now.AddSeconds(-5), Now)
+               F.Form1.ListBox1.Items.Add("9502")
+               dobleClic()
+               Assert.NotEqual(0, F.Form1.ListBox1.Items.Count)
+           End Sub)
+        AltaUsuario("Hugo 9502", "9502", admin:=True)
+        Entrar("9502")
+        UI(Sub()
+               AceptarMensaje()
+               dobleClic()
+           End Sub)
+        UI(Sub()
+               Assert.Equal(0, F.Form1.ListBox1.Items.Count)
+               F.Form1.RestaurarDCPRetailToolStripMenuItem.PerformClick()
+               Assert.False(F.Form1.Visible)
+               F.Form1.RestaurarDCPRetailToolStripMenuItem.PerformClick()
+               Assert.True(F.Form1.Visible)
+           End Sub)
+        Salir()
+    End Sub
+End Class
