@@ -86,23 +86,26 @@ Public Module Ayuda
         Return Nothing
     End Function
 
-    ''' <summary>Answers the next MsgBox with its first button (OK / Si) and keeps its text.</summary>
+    ''' <summary>Answers the next MsgBox with its first button (OK / Si) and keeps its text, which
+    ''' Mono's MessageBoxForm paints (field msgbox_text) instead of holding in a control.</summary>
     Public Sub AceptarMensaje(Optional ByVal texto As List(Of String) = Nothing)
         Cuando(Function() Dialogo("MessageBox") IsNot Nothing,
                Sub()
                    Dim d = Dialogo("MessageBox")
-                   If texto IsNot Nothing Then texto.Add(String.Join(" ", Todos(d).Select(Function(c) c.Text)))
+                   If texto IsNot Nothing Then texto.Add(d.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
                    Todos(d).OfType(Of Button).First.PerformClick()
                End Sub)
     End Sub
 
-    ''' <summary>Types the answer into the next InputBox and accepts it.</summary>
+    ''' <summary>Types the answer into the next InputBox (under Mono a plain Form with a TextBox and
+    ''' an AcceptButton) and accepts it.</summary>
     Public Sub ResponderInputBox(ByVal respuesta As String)
-        Cuando(Function() Dialogo("InputBox") IsNot Nothing,
+        Dim caja As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(
+                                        Function(f) f.GetType Is GetType(Form) AndAlso f.Visible AndAlso f.AcceptButton IsNot Nothing)
+        Cuando(Function() caja() IsNot Nothing,
                Sub()
-                   Dim d = Dialogo("InputBox")
-                   Todos(d).OfType(Of TextBox).First.Text = respuesta
-                   d.AcceptButton.PerformClick()
+                   Todos(caja()).OfType(Of TextBox).First.Text = respuesta
+                   caja().AcceptButton.PerformClick()
                End Sub)
     End Sub
 

@@ -3,29 +3,6 @@
 <Collection("BELREZA")>
 Public Class DialogosEstadoTests
 
-    ''' <summary>Answers the next InputBox. Under Mono it is a plain Form (with a TextBox and an
-    ''' AcceptButton), which Ayuda.ResponderInputBox does not find by its class name.</summary>
-    Private Shared Sub Responder(ByVal respuesta As String)
-        Dim caja As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(
-                                        Function(f) f.GetType Is GetType(Form) AndAlso f.Visible AndAlso f.AcceptButton IsNot Nothing)
-        Cuando(Function() caja() IsNot Nothing,
-               Sub()
-                   Todos(caja()).OfType(Of TextBox).First.Text = respuesta
-                   caja().AcceptButton.PerformClick()
-               End Sub)
-    End Sub
-
-    ''' <summary>Accepts the next MsgBox and keeps its text: Mono's MessageBoxForm paints it (field
-    ''' msgbox_text) instead of showing it in a control.</summary>
-    Private Shared Sub Aceptar(ByVal texto As List(Of String))
-        Cuando(Function() Dialogo("MessageBox") IsNot Nothing,
-               Sub()
-                   Dim d = Dialogo("MessageBox")
-                   texto.Add(d.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
-                   Todos(d).OfType(Of Button).First.PerformClick()
-               End Sub)
-    End Sub
-
     ''' <summary>J22: Button25's configuracion keeps CheckBox1 as the identificaciones setting and
     ''' CheckBox2 as Form1's CheckBox1; Ver Consola shows the button that opens consola with the hour
     ''' code, and a wrong code is refused.</summary>
@@ -47,11 +24,11 @@ Public Class DialogosEstadoTests
                F.Form1.Button25.PerformClick()
                F.Form1.VerConsolaToolStripMenuItem.PerformClick()
                Assert.True(F.Form1.ToolStripSplitButton1.Visible)
-               Responder("0")
+               ResponderInputBox("0")
                F.Form1.ToolStripSplitButton1.PerformButtonClick()
                Assert.Equal("Codigo de Acceso a Consola Erroneo", F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1))
                ' The code the program asks for: the date and hour, without "/", in hexadecimal.
-               Responder(Hex(Replace$(Now.Date & Now.Hour, "/", "")))
+               ResponderInputBox(Hex(Replace$(Now.Date & Now.Hour, "/", "")))
                Cuando(Function() F.consola.Visible,
                       Sub()
                           log = F.consola.TextBox2.Text
@@ -77,12 +54,12 @@ Public Class DialogosEstadoTests
                Cuando(Function() F.copia.Visible,
                       Sub()
                           F.copia.TextBox1.Text = "c:\Informes\h9b-copia.sql"
-                          Aceptar(dicho)
+                          AceptarMensaje(dicho)
                           F.copia.Button1.PerformClick()
                           F.copia.Close()
                       End Sub)
                F.Form1.Button22.PerformClick()
-               Responder("0")
+               ResponderInputBox("0")
                F.Form1.Button23.PerformClick()
                Assert.Equal("Identificacion Erronea", F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1))
            End Sub)
@@ -91,7 +68,7 @@ Public Class DialogosEstadoTests
         Try
             ' After the drop the code deletes the fingerprint file, which this machine has not.
             Dim e = Assert.ThrowsAny(Of Exception)(Sub() UI(Sub()
-                                                                 Responder(F.inicio.nserie.Text)
+                                                                 ResponderInputBox(F.inicio.nserie.Text)
                                                                  F.Form1.Button23.PerformClick()
                                                              End Sub))
             Assert.IsType(Of FileNotFoundException)(e.InnerException)
@@ -117,7 +94,7 @@ Public Class DialogosEstadoTests
                           F.acercade.Close()
                       End Sub)
                F.Form1.AcercaDeDCPRetailToolStripMenuItem1.PerformClick()
-               Aceptar(dicho)
+               AceptarMensaje(dicho)
                F.Form1.AyudaToolStripMenuItem.PerformClick()
                Cuando(Function() F.registro.Visible,
                       Sub()
