@@ -32,6 +32,7 @@ export PATH="$REPO/stubs/path:$PATH"
 if [ -z "$DISPLAY" ]; then
   n=77; while [ -e /tmp/.X$n-lock ]; do n=$((n+1)); done
   Xvfb :$n -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  trap "kill $! 2>/dev/null" EXIT
   export DISPLAY=:$n
   sleep 1
 fi
