@@ -5,14 +5,6 @@
 Public Class AdministracionTests
     Const Politica As String = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\System"
 
-    Private Shared Function Esperar(ByVal condicion As Func(Of Boolean)) As Boolean
-        For i = 1 To 100
-            If condicion() Then Return True
-            Threading.Thread.Sleep(100)
-        Next
-        Return False
-    End Function
-
     Private Shared Function Registro() As Object
         Return Microsoft.Win32.Registry.GetValue(Politica, "DisableTaskmgr", Nothing)
     End Function

@@ -3,17 +3,6 @@
 <Collection("BELREZA")>
 Public Class AltaListaSesionTests
 
-    ''' <summary>Waits up to the given seconds until the condition holds on the UI thread.</summary>
-    Private Shared Function Esperar(ByVal condicion As Func(Of Boolean), ByVal segundos As Integer) As Boolean
-        Dim hecho = False
-        For i = 1 To segundos * 5
-            UI(Sub() hecho = condicion())
-            If hecho Then Return True
-            Threading.Thread.Sleep(200)
-        Next
-        Return False
-    End Function
-
     ''' <summary>J4: Guardar Usuario stores the user and clears the form, showing the next code;
     ''' Cancelar closes it and the main window is usable again.</summary>
     <Fact>

@@ -78,6 +78,34 @@ Public Module Ayuda
         Next
     End Sub
 
+    ''' <summary>Opens the dialog with the menu item, runs the steps once it shows, then closes it
+    ''' (both named on the UI thread, where the program's forms live).</summary>
+    Public Sub EnDialogo(ByVal menu As Func(Of ToolStripMenuItem), ByVal forma As Func(Of Form), ByVal pasos As Action)
+        UI(Sub()
+               Dim dialogo = forma()
+               Cuando(Function() dialogo.Visible,
+                      Sub()
+                          Try
+                              pasos()
+                          Finally
+                              dialogo.Close()
+                          End Try
+                      End Sub)
+               menu().PerformClick()
+           End Sub)
+    End Sub
+
+    ''' <summary>Waits up to the given seconds until the condition holds on the UI thread.</summary>
+    Public Function Esperar(ByVal condicion As Func(Of Boolean), Optional ByVal segundos As Integer = 10) As Boolean
+        Dim hecho = False
+        For i = 1 To segundos * 5
+            UI(Sub() hecho = condicion())
+            If hecho Then Return True
+            Threading.Thread.Sleep(200)
+        Next
+        Return False
+    End Function
+
     ''' <summary>The open dialog whose class name holds this text (MsgBox, InputBox), or Nothing.</summary>
     Public Function Dialogo(ByVal tipo As String) As Form
         For Each f As Form In Application.OpenForms

@@ -1,23 +1,6 @@
 <Collection("BELREZA")>
 Public Class DepartamentosHorariosTests
 
-    ''' <summary>Opens the dialog with the menu item, runs the steps once it shows, then closes it
-    ''' (both named on the UI thread, where the program's forms live).</summary>
-    Private Sub EnDialogo(ByVal menu As Func(Of ToolStripMenuItem), ByVal forma As Func(Of Form), ByVal pasos As Action)
-        UI(Sub()
-               Dim dialogo = forma()
-               Cuando(Function() dialogo.Visible,
-                      Sub()
-                          Try
-                              pasos()
-                          Finally
-                              dialogo.Close()
-                          End Try
-                      End Sub)
-               menu().PerformClick()
-           End Sub)
-    End Sub
-
     ''' <summary>A click on the grid's row whose column holds the text, as the user makes it.</summary>
     Private Sub ClicFila(ByVal grid As DataGridView, ByVal columna As String, ByVal texto As String)
         Dim fila = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(columna).Value) = texto).Index

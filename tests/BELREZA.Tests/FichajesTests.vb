@@ -2,21 +2,6 @@
 <Collection("BELREZA")>
 Public Class FichajesTests
 
-    ''' <summary>Opens a dialog from its menu item, runs the action inside it, then closes it.</summary>
-    Private Sub Dentro(ByVal menu As Func(Of ToolStripMenuItem), ByVal dialogo As Func(Of Form), ByVal accion As Action)
-        UI(Sub()
-               Cuando(Function() dialogo().Visible,
-                      Sub()
-                          Try
-                              accion()
-                          Finally
-                              dialogo().Close()
-                          End Try
-                      End Sub)
-               menu().PerformClick()
-           End Sub)
-    End Sub
-
     Private Function Tabla(ByVal grid As DataGridView) As DataRow()
         Return CType(grid.DataSource, DataView).ToTable.Select()
     End Function
@@ -42,7 +27,7 @@ Public Class FichajesTests
             Salir()
         Next
         Dim filas, solo As DataRow()
-        Dentro(Function() F.Form1.ListadoDeFichaesToolStripMenuItem, Function() F.listfich,
+        EnDialogo(Function() F.Form1.ListadoDeFichaesToolStripMenuItem, Function() F.listfich,
                Sub()
                    With F.listfich
                        .fechalistados1.Value = Today
@@ -77,7 +62,7 @@ Public Class FichajesTests
             Salir()
         Next
         Dim filas As DataRow() = Nothing, total As String = Nothing
-        Dentro(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
+        EnDialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
                Sub()
                    With F.fichemp
                        Elegir(.usuariosempa, id, "Ramon")
@@ -105,7 +90,7 @@ Public Class FichajesTests
         Fichar(id, "Sonia", "2020-01-06", "12:30:00", "Salida")
         Fichar(id, "Sonia", "2020-01-06", "15:00:00", "Entrada")
         Dim filas As DataRow() = Nothing, total As String = Nothing
-        Dentro(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
+        EnDialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
                Sub()
                    With F.fichemp
                        Elegir(.usuariosempa, id, "Sonia")
@@ -133,7 +118,7 @@ Public Class FichajesTests
         Fichar(idu, "Ulises", "2020-02-05", "10:00:00", "Entrada")
         Fichar(idu, "Ulises", "2020-02-05", "10:30:00", "Salida")
         Dim filas As DataRow() = Nothing
-        Dentro(Function() F.Form1.ListadoDeFichajesTotalesToolStripMenuItem, Function() F.fichtotal,
+        EnDialogo(Function() F.Form1.ListadoDeFichajesTotalesToolStripMenuItem, Function() F.fichtotal,
                Sub()
                    With F.fichtotal
                        .fechalistadosemp1.Value = #2/3/2020#
@@ -158,7 +143,7 @@ Public Class FichajesTests
         Salir()
         Entrar("7031")
         Dim dentro1, fuera1, dentro2, fuera2 As String(), cuenta As String = Nothing
-        Dentro(Function() F.Form1.EmpleadosTrabajandoActualmenteToolStripMenuItem, Function() F.empleact,
+        EnDialogo(Function() F.Form1.EmpleadosTrabajandoActualmenteToolStripMenuItem, Function() F.empleact,
                Sub()
                    dentro1 = F.empleact.ListBox1.Items.Cast(Of String).ToArray
                    fuera1 = F.empleact.ListBox2.Items.Cast(Of String).ToArray
