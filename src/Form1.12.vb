@@ -128,7 +128,7 @@ Partial Public Class Form1
             ' BETWEEN includes both end dates. The bounds are passed as the raw text of the two
             ' date boxes.
             comando.CommandText = "SELECT * FROM incidencias where (codusuario = @codusuario) and (fecha between @fecha1 And @fecha2)"
-            comando.Parameters.AddWithValue("@codusuario", CStr(Val(Listadoinci.usuariosempa.Text)))
+            comando.Parameters.AddWithValue("@codusuario", Split(Listadoinci.usuariosempa.Text, " - ")(0))
             comando.Parameters.AddWithValue("@fecha1", Listadoinci.fechalistadosemp1.Text)
             comando.Parameters.AddWithValue("@fecha2", Listadoinci.fechalistadosemp2.Text)
             comando.CommandType = CommandType.Text
@@ -188,7 +188,7 @@ Partial Public Class Form1
                 comando = New MySqlCommand
                 comando.CommandText = sqlstr7
                 ' Stored as the same user code used to filter, not as a value read from the row.
-                comando.Parameters.AddWithValue("@codusuario", CStr(Val(Listadoinci.usuariosempa.Text)))
+                comando.Parameters.AddWithValue("@codusuario", Split(Listadoinci.usuariosempa.Text, " - ")(0))
                 comando.Parameters.AddWithValue("@usuario", usuario)
                 ' CStr formats dates and times in the current culture, so the text in temporalinc
                 ' follows the machine's regional settings.
