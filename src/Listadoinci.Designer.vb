@@ -139,6 +139,7 @@ Partial Class Listadoinci
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.usuariosempa)
         Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "Listadoinci"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Listado de Incidencias"

@@ -530,7 +530,7 @@ Partial Class Nhorario
         Me.Controls.Add(Me.Label9)
         Me.Controls.Add(Me.Numnhorario)
         Me.Controls.Add(Me.Label1)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.MaximizeBox = False
         Me.Name = "Nhorario"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -289,7 +289,7 @@ Partial Class confisoftware
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.coddepartamento)
         Me.Controls.Add(Me.Label1)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.MaximizeBox = False
         Me.Name = "confisoftware"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

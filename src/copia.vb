@@ -1,6 +1,10 @@
 Public Class copia
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If TextBox1.Text = "" Then
+            MsgBox("Introduzca Nombre de Archivo por favor")
+            Exit Sub
+        End If
         ' mysqldump writes to its standard output, which is copied into the file through the
         ' program's own file calls.
         Dim p As New Process

@@ -112,6 +112,7 @@ Partial Class empleact
         Me.Controls.Add(Me.emplet)
         Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "empleact"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Empleados Actualmente Trabajando"

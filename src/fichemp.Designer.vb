@@ -161,6 +161,7 @@ Partial Class fichemp
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.usuariosempa)
         Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "fichemp"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Listado de Fichajes Emparejados"

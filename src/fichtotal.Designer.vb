@@ -106,6 +106,7 @@ Partial Class fichtotal
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.fechalistadosemp1)
         Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "fichtotal"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Listado de Fichajes Totales"

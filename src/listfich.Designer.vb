@@ -128,6 +128,7 @@ Partial Class listfich
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.usuarioslistados)
         Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "listfich"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Listado de Fichajes"

@@ -70,6 +70,7 @@ Partial Class listinci
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.linci)
         Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "listinci"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Registrar Incidencia"

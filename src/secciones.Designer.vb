@@ -189,7 +189,7 @@ Partial Class secciones
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.depsec)
         Me.Controls.Add(Me.Label1)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.MaximizeBox = False
         Me.Name = "secciones"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -43,7 +43,7 @@ Public Class DialogosEstadoTests
         Assert.Contains("Consola Iniciada", log)
     End Sub
 
-    ''' <summary>J23: Button22's copia dumps BELREZA into the named file and says where; Button23 drops
+    ''' <summary>J23: Button22's copia refuses an empty name, dumps BELREZA into the named file and says where; Button23 drops
     ''' the database only with the confirmation code. The database is then restored from that copy.</summary>
     <Fact>
     Public Sub Copia_y_eliminar_base()
@@ -53,6 +53,9 @@ Public Class DialogosEstadoTests
         UI(Sub()
                Cuando(Function() F.copia.Visible,
                       Sub()
+                          F.copia.TextBox1.Text = ""
+                          AceptarMensaje(dicho)
+                          F.copia.Button1.PerformClick()
                           F.copia.TextBox1.Text = "c:\Informes\h9b-copia.sql"
                           AceptarMensaje(dicho)
                           F.copia.Button1.PerformClick()
@@ -63,7 +66,8 @@ Public Class DialogosEstadoTests
                F.Form1.Button23.PerformClick()
                Assert.Equal("Identificacion Erronea", F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1))
            End Sub)
-        Assert.Contains("c:\Informes\h9b-copia.sql", dicho(0))
+        Assert.Equal("Introduzca Nombre de Archivo por favor", dicho(0))
+        Assert.Contains("c:\Informes\h9b-copia.sql", dicho(1))
         Assert.Contains("'9501'", File.ReadAllText(copia))
         Try
             ' After the drop the code deletes the fingerprint file, which this machine has not.

@@ -33,11 +33,24 @@ Public Class IncidenciasTests
     End Sub
 
     ''' <summary>J11: after "Añadir Incidencia" (or the tray's) each card log-in opens an incidence of
-    ''' the chosen type for that user; a later one closes it.</summary>
+    ''' the chosen type for that user; a later one closes it. Aceptar on the prompt entry is refused.</summary>
     <Fact>
     Public Sub Registrar_incidencia_con_tarjeta()
         Dim ana = AltaUsuario("Ana 6001", "6001")
         Dim bea = AltaUsuario("Bea 6002", "6002")
+        Dim sigue As Boolean, dicho As String = Nothing
+        UI(Sub()
+               Cuando(Function() F.listinci.Visible,
+                      Sub()
+                          F.listinci.Button1.PerformClick()
+                          sigue = F.listinci.Visible
+                          dicho = F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1)
+                          F.listinci.Button2.PerformClick()
+                      End Sub)
+               F.Form1.RegistrarIncidenciaToolStripMenuItem.PerformClick()
+           End Sub)
+        Assert.True(sigue)
+        Assert.Equal("Por favor Escoja Tipo de Incidencia", dicho)
         MarcarIncidencia(Function(f1) f1.RegistrarIncidenciaToolStripMenuItem, 3)
         Entrar("6001")
         MarcarIncidencia(Function(f1) f1.MarcarIncidenciaToolStripMenuItem, 3)
