@@ -22,7 +22,7 @@ if ! db_up; then
   for i in $(seq 30); do db_up && break; sleep 1; done
 fi
 
-mkdir -p "$WORK/c:/infoBELREZA" "$WORK/c:/infoDSC" "$WORK/c:/Informes"
+mkdir -p "$WORK/c:/infoBELREZA" "$WORK/c:/Informes"
 # Windows finds a file whatever the case of its name; this file system does not. The code writes
 # PRUDSC_1.dp and reads pruDSC_1.dp (likewise _2, and c:\informes for c:\Informes): link the two names.
 for n in 1 2; do ln -sfn PRUDSC_$n.dp "$WORK/c:/infoBELREZA/pruDSC_$n.dp"; done

@@ -397,6 +397,13 @@ conectar:
                         comando.Connection = DBCon
                         comando.ExecuteNonQuery()
 
+                        queryString = "ALTER TABLE `BELREZA`.`fichajes` ADD COLUMN `ES` varchar(40) NULL DEFAULT NULL;"
+                        comando = New MySqlCommand
+                        comando.CommandText = queryString
+                        comando.CommandType = CommandType.Text
+                        comando.Connection = DBCon
+                        comando.ExecuteNonQuery()
+
 
                         ' No Exit Do here, so the next pass runs case "1.17", the last step of the
                         ' chain.
@@ -413,6 +420,27 @@ conectar:
                         comando.ExecuteNonQuery()
 
                         queryString = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `pass_simpel` varchar(40) NULL DEFAULT NULL;"
+                        comando = New MySqlCommand
+                        comando.CommandText = queryString
+                        comando.CommandType = CommandType.Text
+                        comando.Connection = DBCon
+                        comando.ExecuteNonQuery()
+
+                        queryString = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `HORARIO` int(11) NOT NULL DEFAULT 0;"
+                        comando = New MySqlCommand
+                        comando.CommandText = queryString
+                        comando.CommandType = CommandType.Text
+                        comando.Connection = DBCon
+                        comando.ExecuteNonQuery()
+
+                        queryString = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `DEPARTAMENTO` int(11) NOT NULL DEFAULT 0;"
+                        comando = New MySqlCommand
+                        comando.CommandText = queryString
+                        comando.CommandType = CommandType.Text
+                        comando.Connection = DBCon
+                        comando.ExecuteNonQuery()
+
+                        queryString = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `seccion` int(11) NOT NULL DEFAULT 0;"
                         comando = New MySqlCommand
                         comando.CommandText = queryString
                         comando.CommandType = CommandType.Text
@@ -461,33 +489,21 @@ conectar:
         End If
 
 
-        Try
-            Dim fichero10 As FileStream
-            Dim ficherol10 As StreamReader
-            fichero10 = File.Open("c:\infoDSC\h2.dp", FileMode.OpenOrCreate, FileAccess.Read)
-            ficherol10 = New StreamReader(fichero10)
-            Try
-                ' CInt maps the stored line onto CheckState (0 unchecked, 1 checked, 2
-                ' indeterminate). The inner Try lets an unparsable line leave the box unchanged
-                ' while the reader still gets closed.
-                CheckBox1.CheckState = CInt(ficherol10.ReadLine)
-            Catch
-            End Try
-
-            ficherol10.Close()
-        Catch
-        End Try
+        CheckBox1.CheckState = My.Settings.Hamster2
         Try
             Dim fichero11 As FileStream
             Dim ficherol11 As StreamReader
             fichero11 = File.Open("c:\infoBELREZA\dcas.dp", FileMode.OpenOrCreate, FileAccess.Read)
             ficherol11 = New StreamReader(fichero11)
+            Dim estado11 As String = ficherol11.ReadLine
+            ' Closed before the box is set: CheckedChanged writes these files.
+            ficherol11.Close()
             Try
-                CheckBox2.CheckState = CInt(ficherol11.ReadLine)
+                ' CInt maps the stored line onto CheckState (0 unchecked, 1 checked, 2
+                ' indeterminate); an unparsable line leaves the box unchanged.
+                CheckBox2.CheckState = CInt(estado11)
             Catch
             End Try
-
-            ficherol11.Close()
         Catch
         End Try
         Try
@@ -495,12 +511,12 @@ conectar:
             Dim ficherol12 As StreamReader
             fichero12 = File.Open("c:\infoBELREZA\s.dp", FileMode.OpenOrCreate, FileAccess.Read)
             ficherol12 = New StreamReader(fichero12)
+            Dim estado12 As String = ficherol12.ReadLine
+            ficherol12.Close()
             Try
-                CheckBox3.CheckState = CInt(ficherol12.ReadLine)
+                CheckBox3.CheckState = CInt(estado12)
             Catch
             End Try
-
-            ficherol12.Close()
         Catch
         End Try
 

@@ -124,6 +124,33 @@ Public Class AdministracionTests
         Directory.Delete(carpeta, True)
     End Sub
 
+    ''' <summary>J19, J22: the ticked boxes "Adm. de Tareas siempre desactivado", "Instalar como
+    ''' Servicio" (here) and "Hamster II" (in a child, whose settings are its own) are applied again at
+    ''' the next start.</summary>
+    <Fact>
+    Public Sub Casillas_de_quiosco_se_aplican_al_arrancar()
+        Try
+            UI(Sub()
+                   F.Form1.CheckBox2.Checked = True
+                   F.Form1.CheckBox3.Checked = True
+                   F.Form1.Button7.PerformClick()
+               End Sub)
+            Dim hamster = Hijo("estado").Trim.EndsWith("|True")
+            Hijo("pulsar CheckBox1")
+            Dim antes = Traza()
+            Assert.Equal(Not hamster, Hijo("estado").Trim.EndsWith("|True"))
+            Assert.Equal(1, Registro())
+            Assert.True(Esperar(Function() Traza.Substring(antes.Length).Contains("sc create DSC-Serv")))
+        Finally
+            Hijo("pulsar CheckBox1")
+            UI(Sub()
+                   F.Form1.CheckBox2.Checked = False
+                   F.Form1.CheckBox3.Checked = False
+                   F.Form1.Button7.PerformClick()
+               End Sub)
+        End Try
+    End Sub
+
     ''' <summary>J20, in children since each ends the process: "Salir y Apagar" shuts down, closing
     ''' the window restarts, Button26 only ends the program.</summary>
     <Fact>

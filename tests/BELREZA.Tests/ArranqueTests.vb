@@ -42,7 +42,7 @@ Public Class ArranqueTests
     Public Sub Prueba_caducada_bloquea_los_botones()
         Dim copia = CopiaDeTrabajo()
         File.WriteAllText(copia & "/c:/infoBELREZA/pruDSC_2.dp", Now.Date.AddDays(-40).ToString)
-        Assert.Equal("Fin de periodo de prueba.|False", Hijo("estado", copia).Trim)
+        Assert.StartsWith("Fin de periodo de prueba.|False|", Hijo("estado", copia))
     End Sub
 
     ''' <summary>J2: "Solo Memorizar Password" saves the connection files and creates nothing.</summary>
@@ -52,6 +52,36 @@ Public Class ArranqueTests
         Hijo("memorizar", copia)
         Assert.Equal("127.0.0.1", File.ReadAllText(copia & "/c:/infoBELREZA/SMR.DP"))
         Assert.Equal(Clave, File.ReadAllText(copia & "/c:/infoBELREZA/PMR.DP"))
+    End Sub
+
+    ''' <summary>J3: a database at 1.14, without what the steps 1.14-1.17 add, is upgraded at start;
+    ''' a new user then punches in and out with E/S and the user list loads it.</summary>
+    <Fact>
+    Public Sub Base_de_datos_1_14_se_actualiza_al_arrancar()
+        For Each orden In {"ALTER TABLE usuarios DROP Administrador, DROP min_max, DROP HORARIO, DROP DEPARTAMENTO, DROP seccion",
+                         "ALTER TABLE confisoftware DROP soft_simpel", "DROP TABLE fichajes", "UPDATE configuracion SET valor = '1.14' WHERE id = 4"}
+            Valor(orden)
+        Next
+        Hijo("estado")
+        Assert.Equal("1.18b", Valor("SELECT valor FROM configuracion WHERE id = 4"))
+        Valor("UPDATE configuracion SET valor = '1.18' WHERE id = 4")
+        Dim id = AltaUsuario("Vicente", "1401")
+        Entrar("1401")
+        Salir()
+        Assert.Equal("Entrada,Salida", Valor("SELECT GROUP_CONCAT(ES ORDER BY id) FROM fichajes WHERE codusuario = @p0", id))
+        Dim cargado As String = Nothing
+        UI(Sub()
+               Cuando(Function() F.listusu.Visible,
+                      Sub()
+                          Dim fila = F.listusu.DataGrid1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(id))
+                          GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                              .Invoke(F.listusu.DataGrid1, {New DataGridViewCellEventArgs(1, fila.Index)})
+                          cargado = F.listusu.nombre.Text
+                          F.listusu.Button1.PerformClick()
+                      End Sub)
+               F.Form1.ListadoDeUsuariosToolStripMenuItem.PerformClick()
+           End Sub)
+        Assert.Equal("Vicente", cargado)
     End Sub
 
     ''' <summary>A copy of the working folder's program files, for a child that changes them.</summary>

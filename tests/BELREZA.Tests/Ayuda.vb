@@ -168,8 +168,8 @@ Public Module Ayuda
     ''' <summary>The child: "primer-arranque" starts the program on a clean folder and answers the
     ''' registration window with the trial and Crear BD with this machine's server; "memorizar" only
     ''' saves a new server and password through Crear BD; "estado" starts it and prints Label18 and
-    ''' whether Button1 is enabled; "pulsar X" starts it, clicks Form1's button or menu item X (or
-    ''' closes the window for "Close") and answers its question with Si.</summary>
+    ''' whether Button1 and CheckBox1 are on; "pulsar X" starts it, clicks Form1's button or menu item X (or
+    ''' toggles the check box X and closes the window, or only closes it for "Close") and answers its question with Si.</summary>
     Public Sub Main(ByVal args() As String)
         reloj = New Timer With {.Interval = 100, .Enabled = True}
         Dim f1 = F.Form1
@@ -204,12 +204,14 @@ Public Module Ayuda
                    Sub()
                        AceptarMensaje()
                        f1.GroupBox6.Visible = True ' the kiosk panel, as an administrator's session shows it
-                       If args(1) = "Close" Then f1.Close() Else f1.GetType.GetProperty(args(1), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f1).PerformClick()
+                       Dim elegido = If(args(1) = "Close", Nothing, f1.GetType.GetProperty(args(1), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f1))
+                       If TypeOf elegido Is CheckBox Then elegido.Checked = Not elegido.Checked
+                       If elegido Is Nothing OrElse TypeOf elegido Is CheckBox Then f1.Close() Else elegido.PerformClick()
                    End Sub)
         Else
             Cuando(Function() f1.Visible AndAlso f1.checkbd.Text.EndsWith("Ok"),
                    Sub()
-                       Console.WriteLine(f1.Label18.Text & "|" & f1.Button1.Enabled)
+                       Console.WriteLine(f1.Label18.Text & "|" & f1.Button1.Enabled & "|" & f1.CheckBox1.Checked)
                        Environment.Exit(0)
                    End Sub)
         End If
