@@ -74,9 +74,7 @@ Public Class AltaListaSesionTests
                Cuando(Function() F.listusu.Visible,
                       Sub()
                           With F.listusu
-                              Dim fila = .DataGrid1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(id))
-                              GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-                                  .Invoke(.DataGrid1, {New DataGridViewCellEventArgs(1, fila.Index)})
+                              ClicFila(.DataGrid1, "id", CStr(id))
                               cargado = {.cod.Text, .nombre.Text, .ntarj_mifare.Text}
                               .modi.PerformClick()
                               .nombre.Text = "Teodoro"

@@ -73,9 +73,7 @@ Public Class ArranqueTests
         UI(Sub()
                Cuando(Function() F.listusu.Visible,
                       Sub()
-                          Dim fila = F.listusu.DataGrid1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(id))
-                          GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-                              .Invoke(F.listusu.DataGrid1, {New DataGridViewCellEventArgs(1, fila.Index)})
+                          ClicFila(F.listusu.DataGrid1, "id", CStr(id))
                           cargado = F.listusu.nombre.Text
                           F.listusu.Button1.PerformClick()
                       End Sub)

@@ -137,6 +137,13 @@ Public Module Ayuda
                End Sub)
     End Sub
 
+    ''' <summary>A click on the grid's row whose column holds the text, as the user makes it.</summary>
+    Public Sub ClicFila(ByVal grid As DataGridView, ByVal columna As String, ByVal texto As String)
+        Dim fila = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(columna).Value) = texto).Index
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(grid, {New DataGridViewCellEventArgs(1, fila)})
+    End Sub
+
     Public Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function

@@ -1,13 +1,6 @@
 <Collection("BELREZA")>
 Public Class DepartamentosHorariosTests
 
-    ''' <summary>A click on the grid's row whose column holds the text, as the user makes it.</summary>
-    Private Sub ClicFila(ByVal grid As DataGridView, ByVal columna As String, ByVal texto As String)
-        Dim fila = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(columna).Value) = texto).Index
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(grid, {New DataGridViewCellEventArgs(1, fila)})
-    End Sub
-
     Private Function Celdas(ByVal grid As DataGridView, ByVal columna As String) As List(Of String)
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(columna).Value)).ToList
     End Function

@@ -19,9 +19,7 @@ Public Class SoftwareTests
                                   .TextBox5.Text = "10"
                                   .Button1.PerformClick()
                               Next
-                              Dim fila = .DataGrid2.Rows.Cast(Of DataGridViewRow).Last.Index
-                              .DataGrid2.GetType.GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-                                  .Invoke(.DataGrid2, {New DataGridViewCellEventArgs(0, fila)})
+                              ClicFila(.DataGrid2, "nombre", "P8 xeyes")
                               Assert.Equal("/usr/bin/xeyes", .TextBox2.Text)
                               .descdepartamenton.Text = "P8 Ojos"
                               .guardep.PerformClick()
