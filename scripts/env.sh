@@ -27,7 +27,11 @@ mkdir -p "$WORK/c:/infoBELREZA" "$WORK/c:/Informes"
 # PRUDSC_1.dp and reads pruDSC_1.dp (likewise _2, and c:\informes for c:\Informes): link the two names.
 for n in 1 2; do ln -sfn PRUDSC_$n.dp "$WORK/c:/infoBELREZA/pruDSC_$n.dp"; done
 [ -e "$WORK/c:/informes" ] || ln -s Informes "$WORK/c:/informes"
+# Stand-in for the fingerprint reader's file, which the reader's own software keeps and the code
+# deletes with the database: an empty DSChubc.fdb where there is none.
+[ -e "$WORK/c:/infoBELREZA/DSChubc.fdb" ] || : > "$WORK/c:/infoBELREZA/DSChubc.fdb"
 export MONO_IOMAP=all
+export MONO_HELP_VIEWER=hh.exe
 export PATH="$REPO/stubs/path:$PATH"
 if [ -z "$DISPLAY" ]; then
   n=77; while [ -e /tmp/.X$n-lock ]; do n=$((n+1)); done

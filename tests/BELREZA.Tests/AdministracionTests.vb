@@ -9,10 +9,6 @@ Public Class AdministracionTests
         Return Microsoft.Win32.Registry.GetValue(Politica, "DisableTaskmgr", Nothing)
     End Function
 
-    Private Shared Function Traza() As String
-        Return If(File.Exists("stubs.log"), File.ReadAllText("stubs.log"), "")
-    End Function
-
     Private Shared Function Ultimo() As String
         With F.Form1.ListBox1.Items
             Return .Item(.Count - 1)

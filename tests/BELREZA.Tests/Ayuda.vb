@@ -144,6 +144,11 @@ Public Module Ayuda
             .Invoke(grid, {New DataGridViewCellEventArgs(1, fila)})
     End Sub
 
+    ''' <summary>The command lines the Windows programs' stand-ins left in stubs.log.</summary>
+    Public Function Traza() As String
+        Return If(File.Exists("stubs.log"), File.ReadAllText("stubs.log"), "")
+    End Function
+
     Public Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function
@@ -176,7 +181,8 @@ Public Module Ayuda
     ''' registration window with the trial and Crear BD with this machine's server; "memorizar" only
     ''' saves a new server and password through Crear BD; "estado" starts it and prints Label18 and
     ''' whether Button1 and CheckBox1 are on; "pulsar X" starts it, clicks Form1's button or menu item X (or
-    ''' toggles the check box X and closes the window, or only closes it for "Close") and answers its question with Si.</summary>
+    ''' toggles the check box X and closes the window, or only closes it for "Close"), answers its question with Si or
+''' its confirmation code, and prints the last event when it ends.</summary>
     Public Sub Main(ByVal args() As String)
         reloj = New Timer With {.Interval = 100, .Enabled = True}
         Dim f1 = F.Form1
@@ -210,7 +216,10 @@ Public Module Ayuda
             Cuando(Function() f1.Visible AndAlso f1.Enabled,
                    Sub()
                        AceptarMensaje()
-                       f1.GroupBox6.Visible = True ' the kiosk panel, as an administrator's session shows it
+                       ResponderInputBox(F.inicio.nserie.Text)
+                       AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Console.WriteLine(f1.ListBox1.Items(f1.ListBox1.Items.Count - 1))
+                       f1.GroupBox6.Visible = True ' the kiosk and database panels, as an administrator's session shows them
+                       f1.GroupBox8.Visible = True
                        Dim elegido = If(args(1) = "Close", Nothing, f1.GetType.GetProperty(args(1), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f1))
                        If TypeOf elegido Is CheckBox Then elegido.Checked = Not elegido.Checked
                        If elegido Is Nothing OrElse TypeOf elegido Is CheckBox Then f1.Close() Else elegido.PerformClick()

@@ -44,7 +44,8 @@ Public Class DialogosEstadoTests
     End Sub
 
     ''' <summary>J23: Button22's copia refuses an empty name, dumps BELREZA into the named file and says where; Button23 drops
-    ''' the database only with the confirmation code. The database is then restored from that copy.</summary>
+    ''' the database and the fingerprint file only with the confirmation code, and ends the program. The database is then
+    ''' restored from that copy.</summary>
     <Fact>
     Public Sub Copia_y_eliminar_base()
         AltaUsuario("Hugo 9501", "9501", admin:=True)
@@ -70,13 +71,12 @@ Public Class DialogosEstadoTests
         Assert.Contains("c:\Informes\h9b-copia.sql", dicho(1))
         Assert.Contains("'9501'", File.ReadAllText(copia))
         Try
-            ' After the drop the code deletes the fingerprint file, which this machine has not.
-            Dim e = Assert.ThrowsAny(Of Exception)(Sub() UI(Sub()
-                                                                 ResponderInputBox(F.inicio.nserie.Text)
-                                                                 F.Form1.Button23.PerformClick()
-                                                             End Sub))
-            Assert.IsType(Of FileNotFoundException)(e.InnerException)
+            ' In a child, since the drop ends the program with End; the fingerprint file goes with it.
+            Dim antes = Traza()
+            Assert.Equal("Base de Datos y Huellas Borrada", Hijo("pulsar Button23").Trim)
             Assert.ThrowsAny(Of MySqlException)(Function() Valor("SELECT 1"))
+            Assert.False(File.Exists("c:/infoBELREZA/DSChubc.fdb"))
+            Assert.DoesNotContain("shutdown.exe", Traza.Substring(antes.Length))
         Finally
             Dim mysql = Process.Start(New ProcessStartInfo("mysql", "--protocol=tcp -h localhost -u root -p" & Clave &
                                       " -e ""CREATE DATABASE IF NOT EXISTS BELREZA;" & vbLf & "USE BELREZA;" & vbLf & "source " & Path.GetFullPath(copia) & """") With {.UseShellExecute = False})
@@ -86,11 +86,11 @@ Public Class DialogosEstadoTests
         Assert.Equal(1L, Valor("SELECT COUNT(*) FROM usuarios WHERE n_tarjeta = '9501'"))
     End Sub
 
-    ''' <summary>J24: the about box shows the versions Form1_Load set; Ayuda asks for the help file;
+    ''' <summary>J24: the about box shows the versions Form1_Load set; Ayuda opens the help file in the viewer;
     ''' Registrar opens registro with the trial button off.</summary>
     <Fact>
     Public Sub Acerca_ayuda_y_registrar()
-        Dim visto As String = Nothing, prueba As Boolean = True, dicho As New List(Of String)
+        Dim visto As String = Nothing, prueba As Boolean = True, antes = Traza()
         UI(Sub()
                Cuando(Function() F.acercade.Visible,
                       Sub()
@@ -98,7 +98,8 @@ Public Class DialogosEstadoTests
                           F.acercade.Close()
                       End Sub)
                F.Form1.AcercaDeDCPRetailToolStripMenuItem1.PerformClick()
-               AceptarMensaje(dicho)
+               ' Mono's own message when the viewer cannot be run; this step ends once registro opens.
+               Cuando(Function() Dialogo("MessageBox") IsNot Nothing OrElse Not prueba, Sub() If Dialogo("MessageBox") IsNot Nothing Then Dialogo("MessageBox").Close() : visto = "sin visor")
                F.Form1.AyudaToolStripMenuItem.PerformClick()
                Cuando(Function() F.registro.Visible,
                       Sub()
@@ -111,7 +112,7 @@ Public Class DialogosEstadoTests
                F.Form1.Show()
            End Sub)
         Assert.Equal("1.16 1.18b " & F.inicio.nserie.Text, visto)
-        Assert.Contains("Ayuda DCP Retail.chm", dicho(0))
+        Assert.True(Esperar(Function() Traza.Substring(antes.Length).Contains("hh.exe " & Path.GetFullPath("Resources/Ayuda DCP Retail.chm"))))
         Assert.False(prueba)
     End Sub
 

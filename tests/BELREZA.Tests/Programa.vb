@@ -9,7 +9,8 @@ Public Class Programa
     Public Sub New()
         Directory.SetCurrentDirectory(Environment.GetEnvironmentVariable("BELREZA_WORK"))
         For Each fichero In Directory.GetFiles("c:/infoBELREZA")
-            If (File.GetAttributes(fichero) And FileAttributes.ReparsePoint) = 0 Then File.Delete(fichero)
+            ' The fingerprint reader's file (scripts/env.sh) belongs to the reader, not to the program.
+            If (File.GetAttributes(fichero) And FileAttributes.ReparsePoint) = 0 AndAlso Not fichero.EndsWith("DSChubc.fdb") Then File.Delete(fichero)
         Next
         Using con As New MySqlConnection("server=localhost;uid=root;password=" & Clave)
             con.Open()
