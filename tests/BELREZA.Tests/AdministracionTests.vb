@@ -9,12 +9,6 @@ Public Class AdministracionTests
         Return Microsoft.Win32.Registry.GetValue(Politica, "DisableTaskmgr", Nothing)
     End Function
 
-    Private Shared Function Ultimo() As String
-        With F.Form1.ListBox1.Items
-            Return .Item(.Count - 1)
-        End With
-    End Function
-
     ''' <summary>J18: Button4 stores both codes, Button5 locks the menus, Button3 unlocks with the
     ''' user code (Rb2) and with the admin code (Rb1).</summary>
     <Fact>

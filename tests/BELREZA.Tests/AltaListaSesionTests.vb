@@ -33,28 +33,24 @@ Public Class AltaListaSesionTests
         AltaUsuario("Sara", "3202")
         Dim textos As New List(Of String)
         Dim generada As String = Nothing
-        UI(Sub()
-               Cuando(Function() F.altausuario.Visible,
-                      Sub()
-                          With F.altausuario
-                              .nombrealta.Text = ""
-                              .ntarj_mifare.Text = "3201"
-                              AceptarMensaje(textos)
-                              .Button2.PerformClick()
-                              .nombrealta.Text = "Otra"
-                              .ntarj_mifare.Text = "3202"
-                              AceptarMensaje(textos)
-                              .Button2.PerformClick()
-                              .nombrealta.Text = "Auto3"
-                              .ntarj_mifare.Text = ""
-                              generada = .codalta.Text.PadLeft(10, "0"c)
-                              AceptarMensaje(textos)
-                              .Button2.PerformClick()
-                              .Close()
-                          End With
-                      End Sub)
-               F.Form1.AltaDeUsuarioToolStripMenuItem.PerformClick()
-           End Sub)
+        EnDialogo(Function() F.Form1.AltaDeUsuarioToolStripMenuItem, Function() F.altausuario,
+                  Sub()
+                      With F.altausuario
+                          .nombrealta.Text = ""
+                          .ntarj_mifare.Text = "3201"
+                          AceptarMensaje(textos)
+                          .Button2.PerformClick()
+                          .nombrealta.Text = "Otra"
+                          .ntarj_mifare.Text = "3202"
+                          AceptarMensaje(textos)
+                          .Button2.PerformClick()
+                          .nombrealta.Text = "Auto3"
+                          .ntarj_mifare.Text = ""
+                          generada = .codalta.Text.PadLeft(10, "0"c)
+                          AceptarMensaje(textos)
+                          .Button2.PerformClick()
+                      End With
+                  End Sub)
         Assert.Equal("Introduca Nombre por favor", textos(0))
         Assert.Equal("Ya existe un cliente con ese Nº de Tarjeta", textos(1))
         Assert.StartsWith("Es Obligatorio asignar un numero Tarjeta.", textos(2))

@@ -149,6 +149,13 @@ Public Module Ayuda
         Return If(File.Exists("stubs.log"), File.ReadAllText("stubs.log"), "")
     End Function
 
+    ''' <summary>The last line of Form1's event list (on the UI thread).</summary>
+    Public Function Ultimo() As String
+        With F.Form1.ListBox1.Items
+            Return .Item(.Count - 1)
+        End With
+    End Function
+
     Public Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function

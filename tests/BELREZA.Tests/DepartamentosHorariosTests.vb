@@ -67,14 +67,8 @@ Public Class DepartamentosHorariosTests
                   End Sub)
         Assert.Equal("07:40|1|14:40|0", Valor("SELECT CONCAT_WS('|', LHE1, LL, DHS2, DL) FROM horarios WHERE id = @p0", numero))
         Dim lista As List(Of String) = Nothing
-        UI(Sub()
-               Cuando(Function() F.altausuario.Visible,
-                      Sub()
-                          lista = F.altausuario.horarioALTA.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToList
-                          F.altausuario.Close()
-                      End Sub)
-               F.Form1.AltaDeUsuarioToolStripMenuItem.PerformClick()
-           End Sub)
+        EnDialogo(Function() F.Form1.AltaDeUsuarioToolStripMenuItem, Function() F.altausuario,
+                  Sub() lista = F.altausuario.horarioALTA.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToList)
         Assert.Contains(numero, lista)
     End Sub
 

@@ -26,7 +26,7 @@ Public Class DialogosEstadoTests
                Assert.True(F.Form1.ToolStripSplitButton1.Visible)
                ResponderInputBox("0")
                F.Form1.ToolStripSplitButton1.PerformButtonClick()
-               Assert.Equal("Codigo de Acceso a Consola Erroneo", F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1))
+               Assert.Equal("Codigo de Acceso a Consola Erroneo", Ultimo())
                ' The code the program asks for: the date and hour, without "/", in hexadecimal.
                ResponderInputBox(Hex(Replace$(Now.Date & Now.Hour, "/", "")))
                Cuando(Function() F.consola.Visible,
@@ -65,7 +65,7 @@ Public Class DialogosEstadoTests
                F.Form1.Button22.PerformClick()
                ResponderInputBox("0")
                F.Form1.Button23.PerformClick()
-               Assert.Equal("Identificacion Erronea", F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1))
+               Assert.Equal("Identificacion Erronea", Ultimo())
            End Sub)
         Assert.Equal("Introduzca Nombre de Archivo por favor", dicho(0))
         Assert.Contains("c:\Informes\h9b-copia.sql", dicho(1))

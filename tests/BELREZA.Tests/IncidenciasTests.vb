@@ -44,7 +44,7 @@ Public Class IncidenciasTests
                       Sub()
                           F.listinci.Button1.PerformClick()
                           sigue = F.listinci.Visible
-                          dicho = F.Form1.ListBox1.Items(F.Form1.ListBox1.Items.Count - 1)
+                          dicho = Ultimo()
                           F.listinci.Button2.PerformClick()
                       End Sub)
                F.Form1.RegistrarIncidenciaToolStripMenuItem.PerformClick()
@@ -76,20 +76,16 @@ Public Class IncidenciasTests
         Valor("INSERT INTO incidencias(codusuario, usuario, fecha, hora_inicio, hora_final, incidencia, nombre_incidencia) " &
               "VALUES(@p0, 'Eva 6010', CURDATE(), @p1, @p2, '2', 'Visita')", id, CStr(Today.AddHours(9)), CStr(Today.AddHours(11.5)))
         Dim vista As DataView = Nothing, total As String = Nothing
-        UI(Sub()
-               Cuando(Function() F.Listadoinci.Visible,
-                      Sub()
-                          With F.Listadoinci
-                              .usuariosempa.SelectedItem = id & " - Eva 6010"
-                              .Button1.PerformClick()
-                              vista = .DataGrid4.DataSource
-                              total = .thoras.Text
-                              .Button2.PerformClick()
-                              .Close()
-                          End With
-                      End Sub)
-               F.Form1.ListadoDeIncidenciasToolStripMenuItem.PerformClick()
-           End Sub)
+        EnDialogo(Function() F.Form1.ListadoDeIncidenciasToolStripMenuItem, Function() F.Listadoinci,
+                  Sub()
+                      With F.Listadoinci
+                          .usuariosempa.SelectedItem = id & " - Eva 6010"
+                          .Button1.PerformClick()
+                          vista = .DataGrid4.DataSource
+                          total = .thoras.Text
+                          .Button2.PerformClick()
+                      End With
+                  End Sub)
         Dim fila = Assert.Single(vista.Cast(Of DataRowView)).Row.ItemArray
         Assert.Equal({"Eva 6010", "2", "Visita", CStr(#2:30:00 AM#)}, {fila(2), fila(4), fila(5), fila(8)})
         Assert.Equal("Total Horas en Incidencias: " & CStr(#2:30:00 AM#), total)

@@ -6,25 +6,21 @@ Public Module Sesion
     Public Function AltaUsuario(ByVal nombre As String, ByVal tarjeta As String, Optional ByVal admin As Boolean = False,
                                 Optional ByVal minutos As String = "60", Optional ByVal usuario As String = "",
                                 Optional ByVal clave As String = "", Optional ByVal programas() As Integer = Nothing) As Integer
-        UI(Sub()
-               Cuando(Function() F.altausuario.Visible,
-                      Sub()
-                          With F.altausuario
-                              .nombrealta.Text = nombre
-                              .ntarj_mifare.Text = tarjeta
-                              .min_max.Text = minutos
-                              .u_sim.Text = usuario
-                              .p_sim.Text = clave
-                              .CheckBox2.Checked = admin
-                              For Each n In If(programas, {})
-                                  CType(Todos(F.altausuario).First(Function(c) c.Name = "ap" & n), CheckBox).Checked = True
-                              Next
-                              .Button2.PerformClick()
-                              .Close()
-                          End With
-                      End Sub)
-               F.Form1.AltaDeUsuarioToolStripMenuItem.PerformClick()
-           End Sub)
+        EnDialogo(Function() F.Form1.AltaDeUsuarioToolStripMenuItem, Function() F.altausuario,
+                  Sub()
+                      With F.altausuario
+                          .nombrealta.Text = nombre
+                          .ntarj_mifare.Text = tarjeta
+                          .min_max.Text = minutos
+                          .u_sim.Text = usuario
+                          .p_sim.Text = clave
+                          .CheckBox2.Checked = admin
+                          For Each n In If(programas, {})
+                              CType(Todos(F.altausuario).First(Function(c) c.Name = "ap" & n), CheckBox).Checked = True
+                          Next
+                          .Button2.PerformClick()
+                      End With
+                  End Sub)
         Return Valor("SELECT MAX(id) FROM usuarios WHERE n_tarjeta = @p0", tarjeta)
     End Function
 

@@ -36,15 +36,6 @@ Public Class SoftwareTests
         Dim ctl = Function(nombre As String) Todos(F.Form1).First(Function(c) c.Name.ToLower = nombre.ToLower)
         Dim vent = Function() F.Form1.StatusStrip1.Items("vent" & n)
         Dim corre = Function() Process.GetProcessesByName("xclock")
-        ' Waits up to 10 s for the slot timer; the condition is read on the UI thread.
-        Dim esperar = Sub(cond As Func(Of Boolean), paso As String)
-                          Dim t = Now, si = False
-                          Do Until si OrElse (Now - t).TotalSeconds > 10
-                              Threading.Thread.Sleep(200)
-                              UI(Sub() si = cond())
-                          Loop
-                          Assert.True(si, paso)
-                      End Sub
         Dim fuera = False
         Entrar("8001")
         Try
@@ -53,23 +44,23 @@ Public Class SoftwareTests
                    Assert.False(ctl("soft" & m).Visible)
                    CType(ctl("soft" & n), Button).PerformClick()
                End Sub)
-            esperar(Function() vent().Visible, "ventN shows while it runs")
+            Assert.True(Esperar(Function() vent().Visible), "ventN shows while it runs")
             UI(Sub() CType(ctl("soft" & n), Button).PerformClick())
             UI(Sub() Assert.Equal("P8 xclock", vent().Text))
             Assert.Single(corre())
             UI(Sub() CType(ctl("c" & n), Button).PerformClick())
-            esperar(Function() corre().Length = 0 AndAlso Not vent().Visible, "CN kills it")
+            Assert.True(Esperar(Function() corre().Length = 0 AndAlso Not vent().Visible), "CN kills it")
 
             UI(Sub() CType(ctl("soft" & n), Button).PerformClick())
-            esperar(Function() vent().Visible, "started again")
+            Assert.True(Esperar(Function() vent().Visible), "started again")
             corre().ToList.ForEach(Sub(p) p.Kill())
-            esperar(Function() Not vent().Visible AndAlso Not ctl("c" & n).Visible, "slot resets when it ends")
+            Assert.True(Esperar(Function() Not vent().Visible AndAlso Not ctl("c" & n).Visible), "slot resets when it ends")
 
             UI(Sub() CType(ctl("soft" & n), Button).PerformClick())
-            esperar(Function() corre().Length = 1, "started a third time")
+            Assert.True(Esperar(Function() corre().Length = 1), "started a third time")
             Salir()
             fuera = True
-            esperar(Function() corre().Length = 0, "log-out closes it")
+            Assert.True(Esperar(Function() corre().Length = 0), "log-out closes it")
         Finally
             If Not fuera Then Salir()
             corre().ToList.ForEach(Sub(p) p.Kill())
