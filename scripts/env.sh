@@ -33,6 +33,15 @@ for n in 1 2; do ln -sfn PRUDSC_$n.dp "$WORK/c:/infoBELREZA/pruDSC_$n.dp"; done
 export MONO_IOMAP=all
 export MONO_HELP_VIEWER=hh.exe
 export PATH="$REPO/stubs/path:$PATH"
+# Stand-in for the Windows library user32 (stubs/user32.c), built here when missing or older than its
+# source. Mono looks for lib<name>.so on LD_LIBRARY_PATH, case-sensitively: the code names "user32",
+# "user32.dll" (found as libuser32.so) and "User32".
+LIB=$REPO/stubs/lib
+if [ ! "$LIB/libuser32.so" -nt "$REPO/stubs/user32.c" ]; then
+  mkdir -p "$LIB" && gcc -shared -fPIC -O2 -o "$LIB/libuser32.so" "$REPO/stubs/user32.c" -lX11
+  ln -sfn libuser32.so "$LIB/libUser32.so"
+fi
+export LD_LIBRARY_PATH="$LIB${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 if [ -z "$DISPLAY" ]; then
   n=77; while [ -e /tmp/.X$n-lock ]; do n=$((n+1)); done
   Xvfb :$n -screen 0 1280x1024x24 >/dev/null 2>&1 &

@@ -116,7 +116,8 @@ Public Class DialogosEstadoTests
         Assert.False(prueba)
     End Sub
 
-    ''' <summary>J25: Timer4 runs the clock; a double-click on the event list clears it for an
+    ''' <summary>J25: Timer4 runs the clock; Timer2's CPU gauge shows the load of busy processors;
+    ''' Listar lists the visible windows' titles; a double-click on the event list clears it for an
     ''' administrator only; the tray's Restaurar hides and shows the window.</summary>
     <Fact>
     Public Sub Reloj_eventos_y_bandeja()
@@ -125,6 +126,21 @@ Public Class DialogosEstadoTests
         Threading.Thread.Sleep(1500)
         UI(Sub()
                Assert.InRange(CDate(F.Form1.hora.Text), Now.AddSeconds(-5), Now)
+           End Sub)
+        Dim ocupados = Enumerable.Range(1, Environment.ProcessorCount).Select(Function(i) Process.Start("sh", "-c 'exec yes > /dev/null'")).ToList
+        Dim reloj = Process.Start("xclock")
+        Try
+            Assert.True(Esperar(Function() Val(F.Form1.Label22.Text) > 0), "CPU gauge above 0 %")
+            Assert.True(Esperar(Function()
+                                    F.Form1.Button12.PerformClick()
+                                    ' The title comes with the NUL that ends it in the buffer.
+                                    Return F.Form1.ComboBox1.Items.Contains("xclock" & vbNullChar)
+                                End Function), "Listar finds xclock")
+        Finally
+            ocupados.ForEach(Sub(p) p.Kill())
+            reloj.Kill()
+        End Try
+        UI(Sub()
                F.Form1.ListBox1.Items.Add("9502")
                dobleClic()
                Assert.NotEqual(0, F.Form1.ListBox1.Items.Count)

@@ -2,7 +2,7 @@
 Public Class SoftwareTests
 
     ''' <summary>J17: confisoftware adds xclock and xeyes and edits xeyes; a user with only xclock
-    ''' sees only its slot; softN starts it once (punch), the slot's timer shows ventN, CN kills it
+    ''' sees only its slot; softN starts it once (punch), the slot's timer shows ventN, vent1 runs, CN kills it
     ''' (punch); a program quit by itself resets the slot; log-out closes a running one.</summary>
     <Fact>
     Public Sub Configurar_lanzar_y_cerrar_programas()
@@ -45,6 +45,11 @@ Public Class SoftwareTests
                    CType(ctl("soft" & n), Button).PerformClick()
                End Sub)
             Assert.True(Esperar(Function() vent().Visible), "ventN shows while it runs")
+            ' xclock is slot 1 on the new database: vent1 brings its windows back (user32 stand-in).
+            UI(Sub()
+                   Assert.Equal("xclock", F.Form1.np1.Text)
+                   F.Form1.vent1.PerformButtonClick()
+               End Sub)
             UI(Sub() CType(ctl("soft" & n), Button).PerformClick())
             UI(Sub() Assert.Equal("P8 xclock", vent().Text))
             Assert.Single(corre())
