@@ -45,10 +45,11 @@ int EnumWindows(WNDENUMPROC callback, int lParam)
     if (!abrir()) return 0;
     if (!XQueryTree(pantalla, DefaultRootWindow(pantalla), &raiz, &padre, &hijos, &n)) n = 0;
     cerrar();
-    /* XQueryTree lists them bottom to top; Windows goes from the top of the Z order. */
+    /* XQueryTree lists them bottom to top; Windows goes from the top of the Z order, and answers
+       0 when the callback stops it. */
     while (n > 0 && callback((int)hijos[n - 1], lParam)) n--;
     if (hijos) XFree(hijos);
-    return 1;
+    return n == 0;
 }
 
 int IsWindowVisible(int hwnd)
