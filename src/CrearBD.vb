@@ -36,6 +36,7 @@ Public Class CrearBD
             tcom.ExecuteNonQuery()
         Catch
             Form1.ListBox1.Items.Add("Error de Conexion.")
+            dconex.Close()
             Exit Sub
         End Try
 
@@ -944,7 +945,7 @@ SOLOPASS:
             Dim x = File.Open(Form1.hRUTA, FileMode.OpenOrCreate, FileAccess.Write)
             Dim SW As New StreamWriter(x)
             SW.Write(contenido)
-            Form1.ruta_huellas.Text = serv.Text
+            Form1.ruta_huellas.Text = rut.Text
             SW.Close()
         Catch ex As Exception
 

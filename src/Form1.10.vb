@@ -27,6 +27,7 @@ Partial Public Class Form1
             drr = cmd.ExecuteReader
         Catch
             ListBox1.Items.Add("Error " & Err.Description)
+            DBCon.Close()
             Exit Sub
         End Try
         While drr.Read
@@ -216,12 +217,12 @@ Partial Public Class Form1
                     .apellidos.Text = drr.Item("APELLIDOS")
                 Catch
                 End Try
-                .telefono.Text = drr.Item("telefono")
-                .email.Text = drr.Item("email")
-                .falta.Text = drr.Item("fechaalta")
-                .CARGO.Text = drr.Item("CARGO")
-                .ANACIMIENTO.Text = drr.Item("ANACIMIENTO")
-                .INFOEXTRA.Text = drr.Item("INFOEXTRA")
+                .telefono.Text = drr.Item("telefono") & ""
+                .email.Text = drr.Item("email") & ""
+                .falta.Text = drr.Item("fechaalta") & ""
+                .CARGO.Text = drr.Item("CARGO") & ""
+                .ANACIMIENTO.Text = drr.Item("ANACIMIENTO") & ""
+                .INFOEXTRA.Text = drr.Item("INFOEXTRA") & ""
                 .horario.SelectedIndex = CInt(drr.Item("HORARIO"))
                 .departamento.SelectedIndex = drr.Item("DEPARTAMENTO")
                 Try

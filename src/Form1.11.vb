@@ -417,16 +417,17 @@ Partial Public Class Form1
                     fecha2 = DR1("fecha")
 
 
-                    ' If retraso cannot be read as a Date, the empty catch keeps the previous
-                    ' row's value in retra, or midnight on the first row, and that value is still
-                    ' added below. The same holds for anticipo and anti.
+                    ' If retraso cannot be read as a Date, retra is set to 00:00:00, so the row adds
+                    ' nothing below. The same holds for anticipo and anti.
                     Try
                         retra = DR1("retraso")
                     Catch ex As Exception
+                        retra = "00:00:00"
                     End Try
                     Try
                         anti = DR1("anticipo")
                     Catch ex As Exception
+                        anti = "00:00:00"
                     End Try
 
                     ' Rows are paired in the order the reader returns them. An Entrada row stores
@@ -535,12 +536,12 @@ Partial Public Class Form1
                 segundost = "0"
 
 
-                ' Each total starts at the default Date, day 1 at midnight, so every full 24 hours
-                ' added shows up as one more Day. Hours are rebuilt as 24 times (Day - 1) plus
-                ' Hour. For example, 30:15:00 accumulated reads as day 2, 06:15:00, giving 24 + 6
-                ' = 30.
-                If totalhoras.Day <> 1 Then
-                    horasp = (24 * (totalhoras.Day - 1))
+                ' Each total starts at the default Date, day 1 of year 1 at midnight, so every full
+                ' 24 hours added shows up as one more day. Hours are rebuilt as 24 times the days
+                ' since then plus Hour. For example, 30:15:00 accumulated reads as day 2, 06:15:00,
+                ' giving 24 + 6 = 30.
+                If totalhoras.Date <> Date.MinValue Then
+                    horasp = (24 * DateDiff(DateInterval.Day, Date.MinValue, totalhoras))
                 End If
                 horasp = Int(horasp) + totalhoras.Hour
                 ' Pads to two digits only. Hours past 99 stay at three digits, as in 105:07:03.
@@ -562,8 +563,8 @@ Partial Public Class Form1
                 End If
                 horast = horasp & ":" & minusp & ":" & segundosp
 
-                If totretraso.Day <> 1 Then
-                    horass = (24 * (totretraso.Day - 1))
+                If totretraso.Date <> Date.MinValue Then
+                    horass = (24 * DateDiff(DateInterval.Day, Date.MinValue, totretraso))
                 End If
 
 
@@ -601,8 +602,8 @@ Partial Public Class Form1
                 segundosx = "0"
                 horasx = "0"
 
-                If totantici.Day <> 1 Then
-                    horasa = (24 * (totantici.Day - 1))
+                If totantici.Date <> Date.MinValue Then
+                    horasa = (24 * DateDiff(DateInterval.Day, Date.MinValue, totantici))
                 End If
 
 

@@ -209,13 +209,14 @@ Partial Public Class Form1
             DBCon2.Close()
             '-------------------END Insert data to temp incid table ----------------------------------
             showgrid6()
+            ' The days horasenincid has rolled into since day 1 of year 1 count as 24 hours each,
+            ' so a total over 24 hours shows as, for example, 26:15:00.
+            Dim totinc As String = Format(Int((horasenincid - Date.MinValue).TotalHours), "00") & Format(horasenincid, ":mm:ss")
             Select Case idioma
                 Case 0
-                    ' horasenincid is joined with its default formatting, which includes the date
-                    ' part. A total over 24 hours shows as the second day of year 1.
-                    Listadoinci.thoras.Text = "Total Horas en Incidencias: " & horasenincid
+                    Listadoinci.thoras.Text = "Total Horas en Incidencias: " & totinc
                 Case 1
-                    Listadoinci.thoras.Text = "Total Hours in Incidence: " & horasenincid
+                    Listadoinci.thoras.Text = "Total Hours in Incidence: " & totinc
             End Select
 
             ToolStripStatusLabel1.Text = ""

@@ -307,6 +307,7 @@ Partial Public Class Form1
         Try
             miAdaptador.Fill(MiDataSet)
         Catch
+            DBCon.Close()
             Exit Function
         End Try
         num_ses = MiDataSet.Tables(0).Rows.Count
@@ -372,6 +373,8 @@ Partial Public Class Form1
                     cerra_p14()
                     cerra_p15()
                     cerra_p16()
+                    aviso_ses.TopMost = False
+                    aviso_ses.Hide()
 
                 End If
             End If

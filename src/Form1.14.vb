@@ -717,7 +717,7 @@ Partial Public Class Form1
         Panel3.Visible = False
     End Sub
 
-    Function creararchivobat(ByVal comand As String, ByVal ruta As String, Optional ByVal ErrInfo As String = "") As Boolean
+    Function creararchivobat(ByVal comand As String, ByVal ruta As String, Optional ByRef ErrInfo As String = "") As Boolean
         Dim resultado As Boolean = False
         Try
             Dim MyFile As StreamWriter = New StreamWriter(ruta)

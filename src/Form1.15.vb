@@ -51,7 +51,7 @@ Partial Public Class Form1
         ' events that would otherwise save them.
         My.Settings.Save()
         ' -s shuts down, -f forces running programs closed, and -t 00 gives no delay.
-        Shell("shutdown.exe -s -f -t 00 -")
+        Shell("shutdown.exe -s -f -t 00")
         End
     End Sub
 

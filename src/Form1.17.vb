@@ -69,7 +69,7 @@ MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
             ' Saved before End for the same reason as in Button14_Click.
             My.Settings.Save()
             ' -s powers off. -f and -t 00 behave as in Button14_Click.
-            Shell("shutdown.exe -s -f -t 00 -", AppWinStyle.MinimizedFocus)
+            Shell("shutdown.exe -s -f -t 00", AppWinStyle.MinimizedFocus)
             End
         End If
     End Sub

@@ -80,12 +80,14 @@ Fin:
             MyDataReader = cmd.ExecuteReader()
         Catch
             ListBox1.Items.Add("Error " & Err.Description)
+            DBCon.Close()
             Exit Sub
         End Try
 
 
         ' Only the last row read is kept in tvalor. The shared field passes the result back to the
-        ' caller.
+        ' caller; it starts empty, so an id with no row gives 0 below.
+        tvalor = ""
         While MyDataReader.Read
             tvalor = MyDataReader("valor")
         End While
@@ -229,6 +231,8 @@ Fin:
                 MyDataReader2 = cmd2.ExecuteReader()
             Catch
                 ListBox1.Items.Add("Error")
+                MyDataReader.Close()
+                DBCon3.Close()
                 Exit Sub
             End Try
             While MyDataReader2.Read
@@ -275,10 +279,10 @@ Fin:
             dia = "0"
             Dim minu As String = "0"
             Dim segu As String = "0"
-            ' Whole days beyond day 1 are turned back into hours. A total of 30h15m is held as day
-            ' 2, 06:15:00, so this gives 24 + 6 = 30 and the result "30:15:00".
-            If Not fecha5.Day = 1 Then
-                dia = 24 * (fecha5.Day - 1)
+            ' Whole days since day 1 of year 1 are turned back into hours. A total of 30h15m is
+            ' held as day 2, 06:15:00, so this gives 24 + 6 = 30 and the result "30:15:00".
+            If Not fecha5.Date = Date.MinValue Then
+                dia = 24 * DateDiff(DateInterval.Day, Date.MinValue, fecha5)
             End If
             dia = Int(dia) + fecha5.Hour
             ' Hours, minutes and seconds are padded to two digits. Hours can exceed two digits,

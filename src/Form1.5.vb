@@ -38,6 +38,7 @@ Partial Public Class Form1
                 dataReader = mySearchCmd.ExecuteReader()
             Catch ex As Exception
                 ListBox1.Items.Add("Error")
+                DBCon.Close()
                 Exit Sub
             End Try
 

@@ -281,9 +281,9 @@ conectar:
             End Select
 
             ' Each case must either Exit Do or move bdnec to the next version. A case that does
-            ' neither repeats the same statements forever. Versions 1.14, 1.15 and 1.16 step
-            ' forward one at a time, so a database at 1.14 runs 1.14, 1.15, 1.16 and 1.17 in turn
-            ' and then exits.
+            ' neither repeats the same statements forever. Versions 1.12 to 1.16 step forward one
+            ' at a time and store the version each step reaches, so a database at 1.12 runs every
+            ' step up to 1.17 in turn and then exits, and one whose step fails resumes there.
             Do
                 Dim comando As MySqlCommand
                 Dim queryString As String
@@ -307,10 +307,11 @@ conectar:
                         ' Form1_Load at that point, before UPDATE_CONFIGURACION stores a version,
                         ' so the next start retries the same step.
                         comando.ExecuteNonQuery()
-                        ' Passes versionbd with index 4, the same index recuperar_configuracion
-                        ' reads before the loop.
-                        Call UPDATE_CONFIGURACION(versionbd, 4)
-                        Exit Do
+                        ' No Exit Do here, so the next pass runs case "1.13".
+                        bdnec = "1.13"
+                        ' Stores the version reached with index 4, the same index
+                        ' recuperar_configuracion reads before the loop.
+                        Call UPDATE_CONFIGURACION(bdnec, 4)
                     Case "1.13"
                         queryString = "ALTER TABLE `BELREZA`.`CONFIsoftware` ADD COLUMN `nombre_proceso` varchar(40) NULL DEFAULT NULL;"
                         comando = New MySqlCommand
@@ -324,8 +325,8 @@ conectar:
                         comando.CommandType = CommandType.Text
                         comando.Connection = DBCon
                         comando.ExecuteNonQuery()
-                        Call UPDATE_CONFIGURACION(versionbd, 4)
-                        Exit Do
+                        bdnec = "1.14"
+                        Call UPDATE_CONFIGURACION(bdnec, 4)
 
                     Case "1.14"
                         queryString = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `Administrador` varchar(30);"
@@ -338,7 +339,7 @@ conectar:
                         ' No Exit Do here, so the next pass runs case "1.15".
                         bdnec = "1.15"
 
-                        Call UPDATE_CONFIGURACION(versionbd, 4)
+                        Call UPDATE_CONFIGURACION(bdnec, 4)
 
                     Case "1.15"
                         queryString = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `min_max` varchar(8) Not NULL;"
@@ -351,7 +352,7 @@ conectar:
                         ' No Exit Do here, so the next pass runs case "1.16".
                         bdnec = "1.16"
 
-                        Call UPDATE_CONFIGURACION(versionbd, 4)
+                        Call UPDATE_CONFIGURACION(bdnec, 4)
 
                     Case "1.16"
                         'crear tabla fichajes
@@ -409,7 +410,7 @@ conectar:
                         ' chain.
                         bdnec = "1.17"
 
-                        Call UPDATE_CONFIGURACION(versionbd, 4)
+                        Call UPDATE_CONFIGURACION(bdnec, 4)
 
                     Case "1.17"
                         queryString = "ALTER TABLE `BELREZA`.`USUARIOS` ADD COLUMN `usu_simpel` varchar(40) NULL DEFAULT NULL;"

@@ -264,6 +264,8 @@ NCLASE:
 
                 ListBox1.Items.Add("Sistema Desbloqueado: Logeado: " & textcompro2.Text & " " & Now.ToString)
                 GroupBox6.Visible = False
+                GroupBox8.Visible = False
+                HorariosToolStripMenuItem.Visible = False
 
                 ConfiguracionToolStripMenuItem.Visible = False
                 BaseDeDatosToolStripMenuItem.Visible = False
@@ -284,6 +286,8 @@ actuar:
 
             GroupBox7.Visible = False
             GroupBox6.Visible = False
+            GroupBox8.Visible = False
+            HorariosToolStripMenuItem.Visible = False
             ConfiguracionToolStripMenuItem.Visible = False
             BaseDeDatosToolStripMenuItem.Visible = False
             FichajesToolStripMenuItem.Visible = False
@@ -837,7 +841,7 @@ seca:
 
         DBCon.Close()
 
-        altausuario.horarioALTA.SelectedIndex = 1
+        altausuario.horarioALTA.SelectedIndex = Min(1, altausuario.horarioALTA.Items.Count - 1)
 
 
     End Sub

@@ -51,6 +51,7 @@ Public Class Lectura_Tarjeta
         Me.Opacity = 0
         forma.ShowInTaskbar = True
         Me.ShowInTaskbar = False
+        aviso2.Visible = False
         TextBox1.Text = ""
         pass.Text = ""
         usu.Text = ""

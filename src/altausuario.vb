@@ -78,6 +78,7 @@ End Sub
                     mensaje = ((MsgBox("Es Obligatorio asignar un numero Tarjeta." + vbCrLf + "¿Desea que se genere un numero automaticamente?" & vbCrLf & vbCrLf & "Haga clic en 'No' si desea introducir usted un numero de Tarjeta", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes))
                     If mensaje = True Then
                         autogenerarel_cb(codalta.Text)
+                        If ntarj_mifare.Text = "" Then GoTo repro
 
                     Else
                         GoTo repro

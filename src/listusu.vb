@@ -94,12 +94,12 @@ Public Class listusu
                     apellidos.Text = CType(DBReader("APELLIDOS"), String)
                 Catch
                 End Try
-                telefono.Text = CType(DBReader("telefono"), String)
-                email.Text = CType(DBReader("email"), String)
-                falta.Text = CType(DBReader("fechaalta"), String)
-                CARGO.Text = CType(DBReader("CARGO"), String)
-                ANACIMIENTO.Text = CType(DBReader("ANACIMIENTO"), String)
-                INFOEXTRA.Text = CType(DBReader("INFOEXTRA"), String)
+                telefono.Text = DBReader("telefono") & ""
+                email.Text = DBReader("email") & ""
+                falta.Text = DBReader("fechaalta") & ""
+                CARGO.Text = DBReader("CARGO") & ""
+                ANACIMIENTO.Text = DBReader("ANACIMIENTO") & ""
+                INFOEXTRA.Text = DBReader("INFOEXTRA") & ""
                 ' SelectedIndex takes the stored number as a position in the list. The combo's
                 ' items must be in the same order as the values stored in HORARIO, DEPARTAMENTO
                 ' and seccion.
@@ -152,12 +152,12 @@ Public Class listusu
                     apellidos.Text = CType(DBReader("APELLIDOS"), String)
                 Catch
                 End Try
-                telefono.Text = CType(DBReader("telefono"), String)
-                email.Text = CType(DBReader("email"), String)
-                falta.Text = CType(DBReader("fechaalta"), String)
-                CARGO.Text = CType(DBReader("CARGO"), String)
-                ANACIMIENTO.Text = CType(DBReader("ANACIMIENTO"), String)
-                INFOEXTRA.Text = CType(DBReader("INFOEXTRA"), String)
+                telefono.Text = DBReader("telefono") & ""
+                email.Text = DBReader("email") & ""
+                falta.Text = DBReader("fechaalta") & ""
+                CARGO.Text = DBReader("CARGO") & ""
+                ANACIMIENTO.Text = DBReader("ANACIMIENTO") & ""
+                INFOEXTRA.Text = DBReader("INFOEXTRA") & ""
                 horario.SelectedIndex = CType(DBReader("HORARIO"), Int32)
                 departamento.SelectedIndex = CType(DBReader("DEPARTAMENTO"), Int32)
                 seccion.SelectedIndex = CType(DBReader("seccion"), Int32)
@@ -206,12 +206,12 @@ Public Class listusu
                     apellidos.Text = CType(DBReader("APELLIDOS"), String)
                 Catch
                 End Try
-                telefono.Text = CType(DBReader("telefono"), String)
-                email.Text = CType(DBReader("email"), String)
-                falta.Text = CType(DBReader("fechaalta"), String)
-                CARGO.Text = CType(DBReader("CARGO"), String)
-                ANACIMIENTO.Text = CType(DBReader("ANACIMIENTO"), String)
-                INFOEXTRA.Text = CType(DBReader("INFOEXTRA"), String)
+                telefono.Text = DBReader("telefono") & ""
+                email.Text = DBReader("email") & ""
+                falta.Text = DBReader("fechaalta") & ""
+                CARGO.Text = DBReader("CARGO") & ""
+                ANACIMIENTO.Text = DBReader("ANACIMIENTO") & ""
+                INFOEXTRA.Text = DBReader("INFOEXTRA") & ""
                 horario.SelectedIndex = CType(DBReader("HORARIO"), Int32)
                 departamento.SelectedIndex = CType(DBReader("DEPARTAMENTO"), Int32)
                 seccion.SelectedIndex = CType(DBReader("seccion"), Int32)
@@ -270,12 +270,12 @@ Public Class listusu
                     apellidos.Text = CType(DBReader("APELLIDOS"), String)
                 Catch
                 End Try
-                telefono.Text = CType(DBReader("telefono"), String)
-                email.Text = CType(DBReader("email"), String)
-                falta.Text = CType(DBReader("fechaalta"), String)
-                CARGO.Text = CType(DBReader("CARGO"), String)
-                ANACIMIENTO.Text = CType(DBReader("ANACIMIENTO"), String)
-                INFOEXTRA.Text = CType(DBReader("INFOEXTRA"), String)
+                telefono.Text = DBReader("telefono") & ""
+                email.Text = DBReader("email") & ""
+                falta.Text = DBReader("fechaalta") & ""
+                CARGO.Text = DBReader("CARGO") & ""
+                ANACIMIENTO.Text = DBReader("ANACIMIENTO") & ""
+                INFOEXTRA.Text = DBReader("INFOEXTRA") & ""
                 horario.SelectedIndex = CType(DBReader("HORARIO"), Int32)
                 departamento.SelectedIndex = CType(DBReader("DEPARTAMENTO"), Int32)
                 seccion.SelectedIndex = CType(DBReader("seccion"), Int32)
@@ -456,13 +456,13 @@ Public Class listusu
                     apellidos.Text = CType(DBReader("APELLIDOS"), String)
                 Catch
                 End Try
-                telefono.Text = CType(DBReader("telefono"), String)
-                email.Text = CType(DBReader("email"), String)
-                falta.Text = CType(DBReader("fechaalta"), String)
-                CARGO.Text = CType(DBReader("CARGO"), String)
-                ANACIMIENTO.Text = CType(DBReader("ANACIMIENTO"), String)
-                INFOEXTRA.Text = CType(DBReader("INFOEXTRA"), String)
-                ntarj_mifare.Text = CType(DBReader("n_tarjeta"), String)
+                telefono.Text = DBReader("telefono") & ""
+                email.Text = DBReader("email") & ""
+                falta.Text = DBReader("fechaalta") & ""
+                CARGO.Text = DBReader("CARGO") & ""
+                ANACIMIENTO.Text = DBReader("ANACIMIENTO") & ""
+                INFOEXTRA.Text = DBReader("INFOEXTRA") & ""
+                ntarj_mifare.Text = DBReader("n_tarjeta") & ""
 
                 ' The flags are read as text and compared with "1". A numeric column value of 1
                 ' converts to "1" through CType.
@@ -675,13 +675,13 @@ Public Class listusu
                     apellidos.Text = CType(DBReader("APELLIDOS"), String)
                 Catch
                 End Try
-                telefono.Text = CType(DBReader("telefono"), String)
-                email.Text = CType(DBReader("email"), String)
-                falta.Text = CType(DBReader("fechaalta"), String)
-                CARGO.Text = CType(DBReader("CARGO"), String)
-                ANACIMIENTO.Text = CType(DBReader("ANACIMIENTO"), String)
-                INFOEXTRA.Text = CType(DBReader("INFOEXTRA"), String)
-                ntarj_mifare.Text = CType(DBReader("n_tarjeta"), String)
+                telefono.Text = DBReader("telefono") & ""
+                email.Text = DBReader("email") & ""
+                falta.Text = DBReader("fechaalta") & ""
+                CARGO.Text = DBReader("CARGO") & ""
+                ANACIMIENTO.Text = DBReader("ANACIMIENTO") & ""
+                INFOEXTRA.Text = DBReader("INFOEXTRA") & ""
+                ntarj_mifare.Text = DBReader("n_tarjeta") & ""
 
                 p_ap1 = CType(DBReader("ap1"), String)
                 p_ap2 = CType(DBReader("ap2"), String)
@@ -881,13 +881,13 @@ Public Class listusu
                     apellidos.Text = CType(DBReader("APELLIDOS"), String)
                 Catch
                 End Try
-                telefono.Text = CType(DBReader("telefono"), String)
-                email.Text = CType(DBReader("email"), String)
-                falta.Text = CType(DBReader("fechaalta"), String)
-                CARGO.Text = CType(DBReader("CARGO"), String)
-                ANACIMIENTO.Text = CType(DBReader("ANACIMIENTO"), String)
-                INFOEXTRA.Text = CType(DBReader("INFOEXTRA"), String)
-                ntarj_mifare.Text = CType(DBReader("n_tarjeta"), String)
+                telefono.Text = DBReader("telefono") & ""
+                email.Text = DBReader("email") & ""
+                falta.Text = DBReader("fechaalta") & ""
+                CARGO.Text = DBReader("CARGO") & ""
+                ANACIMIENTO.Text = DBReader("ANACIMIENTO") & ""
+                INFOEXTRA.Text = DBReader("INFOEXTRA") & ""
+                ntarj_mifare.Text = DBReader("n_tarjeta") & ""
 
                 p_ap1 = CType(DBReader("ap1"), String)
                 p_ap2 = CType(DBReader("ap2"), String)
@@ -1086,13 +1086,13 @@ Public Class listusu
                     apellidos.Text = CType(DBReader("APELLIDOS"), String)
                 Catch
                 End Try
-                telefono.Text = CType(DBReader("telefono"), String)
-                email.Text = CType(DBReader("email"), String)
-                falta.Text = CType(DBReader("fechaalta"), String)
-                CARGO.Text = CType(DBReader("CARGO"), String)
-                ANACIMIENTO.Text = CType(DBReader("ANACIMIENTO"), String)
-                INFOEXTRA.Text = CType(DBReader("INFOEXTRA"), String)
-                ntarj_mifare.Text = CType(DBReader("n_tarjeta"), String)
+                telefono.Text = DBReader("telefono") & ""
+                email.Text = DBReader("email") & ""
+                falta.Text = DBReader("fechaalta") & ""
+                CARGO.Text = DBReader("CARGO") & ""
+                ANACIMIENTO.Text = DBReader("ANACIMIENTO") & ""
+                INFOEXTRA.Text = DBReader("INFOEXTRA") & ""
+                ntarj_mifare.Text = DBReader("n_tarjeta") & ""
 
                 p_ap1 = CType(DBReader("ap1"), String)
                 p_ap2 = CType(DBReader("ap2"), String)

@@ -147,7 +147,7 @@ Public Class AdministracionTests
     Public Sub Apagar_reiniciar_y_salir()
         Dim antes = Traza()
         Hijo("pulsar SalirYCerrarToolStripMenuItem")
-        Assert.True(Esperar(Function() Traza.Substring(antes.Length).Contains("shutdown.exe -s -f -t 00 -")))
+        Assert.True(Esperar(Function() Traza.Substring(antes.Length).Contains("shutdown.exe -s -f -t 00" & vbLf)))
         antes = Traza()
         Hijo("pulsar Close")
         Assert.True(Esperar(Function() Traza.Substring(antes.Length).Contains("shutdown.exe -r -f -t 00")))

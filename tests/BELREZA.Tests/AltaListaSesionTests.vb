@@ -4,23 +4,28 @@
 Public Class AltaListaSesionTests
 
     ''' <summary>J4: Guardar Usuario stores the user and clears the form, showing the next code;
-    ''' Cancelar closes it and the main window is usable again.</summary>
+    ''' Cancelar closes it and the main window is usable again. It opens with no schedules too.</summary>
     <Fact>
     Public Sub Nuevo_usuario_se_guarda_y_el_formulario_queda_limpio()
         Dim despues() As String = Nothing
-        UI(Sub()
-               Cuando(Function() F.altausuario.Visible,
-                      Sub()
-                          With F.altausuario
-                              .nombrealta.Text = "Rosa"
-                              .ntarj_mifare.Text = "3101"
-                              .Button2.PerformClick()
-                              despues = {.nombrealta.Text, .ntarj_mifare.Text, .codalta.Text}
-                              .Button3.PerformClick()
-                          End With
-                      End Sub)
-               F.Form1.AltaDeUsuarioToolStripMenuItem.PerformClick()
-           End Sub)
+        Valor("RENAME TABLE horarios TO horarios_aparte; CREATE TABLE horarios LIKE horarios_aparte")
+        Try
+            UI(Sub()
+                   Cuando(Function() F.altausuario.Visible,
+                          Sub()
+                              With F.altausuario
+                                  .nombrealta.Text = "Rosa"
+                                  .ntarj_mifare.Text = "3101"
+                                  .Button2.PerformClick()
+                                  despues = {.nombrealta.Text, .ntarj_mifare.Text, .codalta.Text}
+                                  .Button3.PerformClick()
+                              End With
+                          End Sub)
+                   F.Form1.AltaDeUsuarioToolStripMenuItem.PerformClick()
+               End Sub)
+        Finally
+            Valor("DROP TABLE horarios; RENAME TABLE horarios_aparte TO horarios")
+        End Try
         Dim id = CInt(Valor("SELECT id FROM usuarios WHERE n_tarjeta = '3101' AND nombre = 'Rosa'"))
         Assert.Equal({"", "", CStr(id + 1)}, despues)
         UI(Sub() Assert.True(F.Form1.Enabled))
@@ -60,18 +65,20 @@ Public Class AltaListaSesionTests
         Assert.Equal(generada, Valor("SELECT n_tarjeta FROM usuarios WHERE nombre = 'Auto3'"))
     End Sub
 
-    ''' <summary>J5: the grid lists the user, a row click loads it, Modificar and Guardar store a
-    ''' new name, Exportar writes it to a CSV in c:\Informes, Borrar Usuario deletes it after Yes.</summary>
+    ''' <summary>J5: the grid lists the user, a row click loads it (with no phone or e-mail), Modificar
+    ''' and Guardar store a new name, Exportar writes it to a CSV in c:\Informes, Borrar Usuario
+    ''' deletes it after Yes.</summary>
     <Fact>
     Public Sub Lista_de_usuarios_carga_modifica_exporta_y_borra()
         Dim id = AltaUsuario("Teo", "3301")
+        Valor("UPDATE usuarios SET telefono = NULL, email = NULL WHERE id = @p0", id)
         Dim cargado() As String = Nothing
         UI(Sub()
                Cuando(Function() F.listusu.Visible,
                       Sub()
                           With F.listusu
                               ClicFila(.DataGrid1, "id", CStr(id))
-                              cargado = {.cod.Text, .nombre.Text, .ntarj_mifare.Text}
+                              cargado = {.cod.Text, .nombre.Text, .ntarj_mifare.Text, .telefono.Text, .min_max.Text}
                               .modi.PerformClick()
                               .nombre.Text = "Teodoro"
                               .guar.PerformClick()
@@ -84,7 +91,7 @@ Public Class AltaListaSesionTests
                       End Sub)
                F.Form1.ListadoDeUsuariosToolStripMenuItem.PerformClick()
            End Sub)
-        Assert.Equal({CStr(id), "Teo", "3301"}, cargado)
+        Assert.Equal({CStr(id), "Teo", "3301", "", "60"}, cargado)
         Dim csv = New DirectoryInfo("c:/Informes").GetFiles("*.csv").OrderBy(Function(f) f.LastWriteTime).Last
         Assert.Contains(";Teodoro;", File.ReadAllText(csv.FullName))
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM usuarios WHERE id = @p0", id))
@@ -92,10 +99,12 @@ Public Class AltaListaSesionTests
     End Sub
 
     ''' <summary>J6: an unknown card and a wrong password are refused with their warnings; the
-    ''' right password opens an administrator's session with the admin panels.</summary>
+    ''' right password opens an administrator's session with the admin panels, which a plain user's
+    ''' card read next takes away.</summary>
     <Fact>
     Public Sub Tarjeta_desconocida_y_password_erronea()
         AltaUsuario("Ines", "3401", admin:=True, usuario:="ines3", clave:="bien")
+        AltaUsuario("Juan", "3402")
         UI(Sub()
                With F.Lectura_Tarjeta
                    F.Form1.Button1.PerformClick()
@@ -119,6 +128,11 @@ Public Class AltaListaSesionTests
                    ' A new instance next time, on its card tab.
                    .Close()
                End With
+               F.Form1.UIDText.Text = "3402"
+               F.Form1.leer_tarjeta("fichaje")
+               Assert.Equal("Juan", F.Form1.textcompro2.Text)
+               Assert.False(F.Form1.GroupBox8.Visible)
+               Assert.False(F.Form1.HorariosToolStripMenuItem.Available)
            End Sub)
         Salir()
     End Sub

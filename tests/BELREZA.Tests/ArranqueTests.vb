@@ -54,14 +54,20 @@ Public Class ArranqueTests
         Assert.Equal(Clave, File.ReadAllText(copia & "/c:/infoBELREZA/PMR.DP"))
     End Sub
 
-    ''' <summary>J3: a database at 1.14, without what the steps 1.14-1.17 add, is upgraded at start;
-    ''' a new user then punches in and out with E/S and the user list loads it.</summary>
+    ''' <summary>J3: a database at 1.12, without what the steps 1.12-1.17 add, is upgraded at start:
+    ''' while fichajes is still there the 1.16 step fails and the version reached stays stored, the
+    ''' next start goes on from it; a new user then punches in and out with E/S and the user list
+    ''' loads it.</summary>
     <Fact>
-    Public Sub Base_de_datos_1_14_se_actualiza_al_arrancar()
+    Public Sub Base_de_datos_1_12_se_actualiza_al_arrancar()
         For Each orden In {"ALTER TABLE usuarios DROP Administrador, DROP min_max, DROP HORARIO, DROP DEPARTAMENTO, DROP seccion",
-                         "ALTER TABLE confisoftware DROP soft_simpel", "DROP TABLE fichajes", "UPDATE configuracion SET valor = '1.14' WHERE id = 4"}
+                         "ALTER TABLE confisoftware DROP nombre_proceso, DROP min_max, DROP soft_simpel",
+                         "ALTER TABLE incidencias DROP nombre_incidencia", "UPDATE configuracion SET valor = '1.12' WHERE id = 4"}
             Valor(orden)
         Next
+        Hijo("estado")
+        Assert.Equal("1.16", Valor("SELECT valor FROM configuracion WHERE id = 4"))
+        Valor("DROP TABLE fichajes")
         Hijo("estado")
         Assert.Equal("1.18b", Valor("SELECT valor FROM configuracion WHERE id = 4"))
         Valor("UPDATE configuracion SET valor = '1.18' WHERE id = 4")

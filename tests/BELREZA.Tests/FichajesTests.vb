@@ -133,6 +133,39 @@ Public Class FichajesTests
         Assert.Equal("2020-02-03", filas(0)("fecha_inicio"))
     End Sub
 
+    ''' <summary>J13 and J14: 100 days of 8 worked hours, more than a month's worth, add up to 800
+    ''' hours in both reports.</summary>
+    <Fact>
+    Public Sub Mas_de_un_mes_de_horas()
+        Dim id = AltaUsuario("Xavi", "7041")
+        For d = 0 To 99
+            Fichar(id, "Xavi", Format(#3/2/2020#.AddDays(d), "yyyy-MM-dd"), "09:00:00", "Entrada")
+            Fichar(id, "Xavi", Format(#3/2/2020#.AddDays(d), "yyyy-MM-dd"), "17:00:00", "Salida")
+        Next
+        Dim total As String = Nothing, filas As DataRow() = Nothing
+        EnDialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
+               Sub()
+                   With F.fichemp
+                       Elegir(.usuariosempa, id, "Xavi")
+                       .fechalistadosemp1.Value = #3/2/2020#
+                       .fechalistadosemp2.Value = #6/9/2020#
+                       .Button1.PerformClick()
+                       total = .thoras.Text
+                   End With
+               End Sub)
+        EnDialogo(Function() F.Form1.ListadoDeFichajesTotalesToolStripMenuItem, Function() F.fichtotal,
+               Sub()
+                   With F.fichtotal
+                       .fechalistadosemp1.Value = #3/2/2020#
+                       .fechalistadosemp2.Value = #6/9/2020#
+                       .Button1.PerformClick()
+                       filas = Tabla(.DataGrid4)
+                   End With
+               End Sub)
+        Assert.Equal("Total Horas Trabajadas : 800:00:00", total)
+        Assert.Equal("800:00:00", filas.Single(Function(r) r("codusuario") = CStr(id))("Horas_Trabajadas"))
+    End Sub
+
     ''' <summary>J16: a user in session is in the first list, one logged out in the second; once the
     ''' first logs out, "Actualizar" on the dialog as it was left moves it; "Cerrar" closes.</summary>
     <Fact>

@@ -67,14 +67,15 @@ Public Class IncidenciasTests
     End Sub
 
     ''' <summary>J15: Buscar lists the user's incidences between the dates with their hours and the
-    ''' total; Exportar writes them to c:\Informes.</summary>
+    ''' total, in hours past 24 too; Exportar writes them to c:\Informes.</summary>
     <Fact>
     Public Sub Listado_y_exportar()
         ' A deleted user leaves a gap: list positions and user codes then differ.
         Valor("DELETE FROM usuarios WHERE id = @p0", AltaUsuario("Leo 6011", "6011"))
         Dim id = AltaUsuario("Eva 6010", "6010")
         Valor("INSERT INTO incidencias(codusuario, usuario, fecha, hora_inicio, hora_final, incidencia, nombre_incidencia) " &
-              "VALUES(@p0, 'Eva 6010', CURDATE(), @p1, @p2, '2', 'Visita')", id, CStr(Today.AddHours(9)), CStr(Today.AddHours(11.5)))
+              "VALUES(@p0, 'Eva 6010', CURDATE(), @p1, @p2, '2', 'Visita'), (@p0, 'Eva 6010', CURDATE(), @p3, @p4, '1', 'Baja')",
+              id, CStr(Today.AddHours(9)), CStr(Today.AddHours(11.5)), CStr(Today), CStr(Today.AddHours(23)))
         Dim vista As DataView = Nothing, total As String = Nothing
         EnDialogo(Function() F.Form1.ListadoDeIncidenciasToolStripMenuItem, Function() F.Listadoinci,
                   Sub()
@@ -86,9 +87,10 @@ Public Class IncidenciasTests
                           .Button2.PerformClick()
                       End With
                   End Sub)
-        Dim fila = Assert.Single(vista.Cast(Of DataRowView)).Row.ItemArray
+        Assert.Equal(2, vista.Count)
+        Dim fila = vista.Cast(Of DataRowView).Single(Function(r) r("incidencia") = "2").Row.ItemArray
         Assert.Equal({"Eva 6010", "2", "Visita", CStr(#2:30:00 AM#)}, {fila(2), fila(4), fila(5), fila(8)})
-        Assert.Equal("Total Horas en Incidencias: " & CStr(#2:30:00 AM#), total)
+        Assert.Equal("Total Horas en Incidencias: 25:30:00", total)
         Dim csv = Directory.GetFiles("c:/Informes").OrderBy(Function(n) File.GetLastWriteTime(n)).Last
         Assert.Contains(";Eva 6010;", File.ReadAllText(csv))
     End Sub
