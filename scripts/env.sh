@@ -43,9 +43,10 @@ if [ ! "$LIB/libuser32.so" -nt "$REPO/stubs/user32.c" ]; then
 fi
 export LD_LIBRARY_PATH="$LIB${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 if [ -z "$DISPLAY" ]; then
-  n=77; while [ -e /tmp/.X$n-lock ]; do n=$((n+1)); done
-  Xvfb :$n -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  # Xvfb finds a free display itself and writes its number once it takes connections.
+  rm -f "$WORK/display"
+  Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$WORK/display" >/dev/null 2>&1 &
   trap "kill $! 2>/dev/null" EXIT
-  export DISPLAY=:$n
-  sleep 1
+  for i in $(seq 100); do [ -s "$WORK/display" ] && break; sleep 0.1; done
+  export DISPLAY=:$(cat "$WORK/display")
 fi
