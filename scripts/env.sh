@@ -44,7 +44,6 @@ fi
 export LD_LIBRARY_PATH="$LIB${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 if [ -z "$DISPLAY" ]; then
   # Xvfb finds a free display itself and writes its number once it takes connections.
-  rm -f "$WORK/display"
   Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$WORK/display" >/dev/null 2>&1 &
   trap "kill $! 2>/dev/null" EXIT
   for i in $(seq 100); do [ -s "$WORK/display" ] && break; sleep 0.1; done

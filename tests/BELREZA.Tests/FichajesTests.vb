@@ -139,8 +139,9 @@ Public Class FichajesTests
     Public Sub Mas_de_un_mes_de_horas()
         Dim id = AltaUsuario("Xavi", "7041")
         For d = 0 To 99
-            Fichar(id, "Xavi", Format(#3/2/2020#.AddDays(d), "yyyy-MM-dd"), "09:00:00", "Entrada")
-            Fichar(id, "Xavi", Format(#3/2/2020#.AddDays(d), "yyyy-MM-dd"), "17:00:00", "Salida")
+            Dim dia = Format(#3/2/2020#.AddDays(d), "yyyy-MM-dd")
+            Fichar(id, "Xavi", dia, "09:00:00", "Entrada")
+            Fichar(id, "Xavi", dia, "17:00:00", "Salida")
         Next
         Dim total As String = Nothing, filas As DataRow() = Nothing
         EnDialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
