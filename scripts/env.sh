@@ -43,9 +43,11 @@ if [ ! "$LIB/libuser32.so" -nt "$REPO/stubs/user32.c" ]; then
 fi
 export LD_LIBRARY_PATH="$LIB${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 if [ -z "$DISPLAY" ]; then
-  # Xvfb finds a free display itself and writes its number once it takes connections.
+  # Xvfb finds a free display itself and writes its number once it takes connections. The file is
+  # opened by the background job, after this shell may look at it: remove an earlier run's number first.
+  rm -f "$WORK/display"
   Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$WORK/display" >/dev/null 2>&1 &
   trap "kill $! 2>/dev/null" EXIT
-  for i in $(seq 100); do [ -s "$WORK/display" ] && break; sleep 0.1; done
+  for i in $(seq 600); do [ -s "$WORK/display" ] && break; sleep 0.1; done
   export DISPLAY=:$(cat "$WORK/display")
 fi
