@@ -16,6 +16,39 @@ Public Class FichajesTests
         Valor("INSERT INTO fichajes(codusuario,usuario,fecha,hora,accion,ES) VALUES(@p0,@p1,@p2,@p3,'Inicio Sesion',@p4)", CStr(id), nombre, fecha, hora, es)
     End Sub
 
+    ''' <summary>"Buscar" in fichemp for the user between the two dates: the rows, and the total in total.</summary>
+    Private Function Emparejados(ByVal id As Integer, ByVal nombre As String, ByVal desde As Date, ByVal hasta As Date, ByRef total As String) As DataRow()
+        Dim filas As DataRow() = Nothing, texto As String = Nothing
+        EnDialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
+               Sub()
+                   With F.fichemp
+                       Elegir(.usuariosempa, id, nombre)
+                       .fechalistadosemp1.Value = desde
+                       .fechalistadosemp2.Value = hasta
+                       .Button1.PerformClick()
+                       filas = Tabla(.DataGrid4)
+                       texto = .thoras.Text
+                   End With
+               End Sub)
+        total = texto
+        Return filas
+    End Function
+
+    ''' <summary>"Buscar" in fichtotal between the two dates: every user's row.</summary>
+    Private Function Totales(ByVal desde As Date, ByVal hasta As Date) As DataRow()
+        Dim filas As DataRow() = Nothing
+        EnDialogo(Function() F.Form1.ListadoDeFichajesTotalesToolStripMenuItem, Function() F.fichtotal,
+               Sub()
+                   With F.fichtotal
+                       .fechalistadosemp1.Value = desde
+                       .fechalistadosemp2.Value = hasta
+                       .Button1.PerformClick()
+                       filas = Tabla(.DataGrid4)
+                   End With
+               End Sub)
+        Return filas
+    End Function
+
     ''' <summary>J12: two users punch in and out; "Todos los usuarios" and today's dates list their
     ''' punches with Entrada/Salida, one chosen user lists only its own; "Exportar a Excel" writes
     ''' that list to a CSV in c:\Informes.</summary>
@@ -61,18 +94,8 @@ Public Class FichajesTests
             Entrar("7011")
             Salir()
         Next
-        Dim filas As DataRow() = Nothing, total As String = Nothing
-        EnDialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
-               Sub()
-                   With F.fichemp
-                       Elegir(.usuariosempa, id, "Ramon")
-                       .fechalistadosemp1.Value = Today
-                       .fechalistadosemp2.Value = Today
-                       .Button1.PerformClick()
-                       filas = Tabla(.DataGrid4)
-                       total = .thoras.Text
-                   End With
-               End Sub)
+        Dim total As String = Nothing
+        Dim filas = Emparejados(id, "Ramon", Today, Today, total)
         Dim entradas = Valor("SELECT GROUP_CONCAT(hora ORDER BY id) FROM fichajes WHERE codusuario = @p0 AND ES = 'Entrada'", CStr(id))
         Dim salidas = Valor("SELECT GROUP_CONCAT(hora ORDER BY id) FROM fichajes WHERE codusuario = @p0 AND ES = 'Salida'", CStr(id))
         Assert.Equal(entradas, String.Join(",", filas.Select(Function(r) r("Entrada"))))
@@ -89,18 +112,8 @@ Public Class FichajesTests
         Fichar(id, "Sonia", "2020-01-06", "08:00:00", "Entrada")
         Fichar(id, "Sonia", "2020-01-06", "12:30:00", "Salida")
         Fichar(id, "Sonia", "2020-01-06", "15:00:00", "Entrada")
-        Dim filas As DataRow() = Nothing, total As String = Nothing
-        EnDialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
-               Sub()
-                   With F.fichemp
-                       Elegir(.usuariosempa, id, "Sonia")
-                       .fechalistadosemp1.Value = #1/6/2020#
-                       .fechalistadosemp2.Value = #1/6/2020#
-                       .Button1.PerformClick()
-                       filas = Tabla(.DataGrid4)
-                       total = .thoras.Text
-                   End With
-               End Sub)
+        Dim total As String = Nothing
+        Dim filas = Emparejados(id, "Sonia", #1/6/2020#, #1/6/2020#, total)
         Assert.Equal(1, filas.Length)
         Assert.Equal("08:00:00", filas(0)("Entrada"))
         Assert.Equal("12:30:00", filas(0)("Salida"))
@@ -117,16 +130,7 @@ Public Class FichajesTests
         Fichar(idt, "Tere", "2020-02-04", "18:15:00", "Salida")
         Fichar(idu, "Ulises", "2020-02-05", "10:00:00", "Entrada")
         Fichar(idu, "Ulises", "2020-02-05", "10:30:00", "Salida")
-        Dim filas As DataRow() = Nothing
-        EnDialogo(Function() F.Form1.ListadoDeFichajesTotalesToolStripMenuItem, Function() F.fichtotal,
-               Sub()
-                   With F.fichtotal
-                       .fechalistadosemp1.Value = #2/3/2020#
-                       .fechalistadosemp2.Value = #2/4/2020#
-                       .Button1.PerformClick()
-                       filas = Tabla(.DataGrid4)
-                   End With
-               End Sub)
+        Dim filas = Totales(#2/3/2020#, #2/4/2020#)
         Dim horas = Function(id As Integer) filas.Single(Function(r) r("codusuario") = CStr(id))("Horas_Trabajadas")
         Assert.Equal("08:15:00", horas(idt))
         Assert.Equal("00:00:00", horas(idu))
@@ -143,26 +147,9 @@ Public Class FichajesTests
             Fichar(id, "Xavi", dia, "09:00:00", "Entrada")
             Fichar(id, "Xavi", dia, "17:00:00", "Salida")
         Next
-        Dim total As String = Nothing, filas As DataRow() = Nothing
-        EnDialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, Function() F.fichemp,
-               Sub()
-                   With F.fichemp
-                       Elegir(.usuariosempa, id, "Xavi")
-                       .fechalistadosemp1.Value = #3/2/2020#
-                       .fechalistadosemp2.Value = #6/9/2020#
-                       .Button1.PerformClick()
-                       total = .thoras.Text
-                   End With
-               End Sub)
-        EnDialogo(Function() F.Form1.ListadoDeFichajesTotalesToolStripMenuItem, Function() F.fichtotal,
-               Sub()
-                   With F.fichtotal
-                       .fechalistadosemp1.Value = #3/2/2020#
-                       .fechalistadosemp2.Value = #6/9/2020#
-                       .Button1.PerformClick()
-                       filas = Tabla(.DataGrid4)
-                   End With
-               End Sub)
+        Dim total As String = Nothing
+        Emparejados(id, "Xavi", #3/2/2020#, #6/9/2020#, total)
+        Dim filas = Totales(#3/2/2020#, #6/9/2020#)
         Assert.Equal("Total Horas Trabajadas : 800:00:00", total)
         Assert.Equal("800:00:00", filas.Single(Function(r) r("codusuario") = CStr(id))("Horas_Trabajadas"))
     End Sub
