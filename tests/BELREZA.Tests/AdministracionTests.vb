@@ -1,4 +1,4 @@
-''' <summary>J18-J21: identification codes, kiosk controls, power and language, through Form1's own
+''' <summary>Identification codes, kiosk controls, power and language, through Form1's own
 ''' buttons, check boxes and menus. The registry values are read back through Mono's registry, and
 ''' the Windows programs' stand-ins leave their command lines in stubs.log.</summary>
 <Collection("BELREZA")>
@@ -9,7 +9,7 @@ Public Class AdministracionTests
         Return Microsoft.Win32.Registry.GetValue(Politica, "DisableTaskmgr", Nothing)
     End Function
 
-    ''' <summary>J18: Button4 stores both codes, Button5 locks the menus, Button3 unlocks with the
+    ''' <summary>Button4 stores both codes, Button5 locks the menus, Button3 unlocks with the
     ''' user code (Rb2) and with the admin code (Rb1).</summary>
     <Fact>
     Public Sub Codigos_bloquear_y_desbloquear()
@@ -42,7 +42,7 @@ Public Class AdministracionTests
            End Sub)
     End Sub
 
-    ''' <summary>J18: codes that do not match are not stored, and a wrong code leaves the menus
+    ''' <summary>Codes that do not match are not stored, and a wrong code leaves the menus
     ''' locked.</summary>
     <Fact>
     Public Sub Codigos_erroneos_rechazados()
@@ -66,12 +66,12 @@ Public Class AdministracionTests
            End Sub)
     End Sub
 
-    ''' <summary>J19, in an administrator's session (the kiosk panel): the task manager value
+    ''' <summary>In an administrator's session (the kiosk panel): the task manager value
     ''' (Button6/7, CheckBox2), the start-with-Windows value (Button8/9), the service (CheckBox3),
     ''' the desktop shell started (Button10) and ended by Timer3 (Button11).</summary>
     <Fact>
     Public Sub Controles_de_quiosco()
-        Dim carpeta = Path.Combine(Path.GetTempPath, "h9a-" & Process.GetCurrentProcess.Id)
+        Dim carpeta = Path.Combine(Path.GetTempPath, "belreza-explorer-" & Process.GetCurrentProcess.Id)
         Directory.CreateDirectory(carpeta)
         File.Copy("/bin/sleep", Path.Combine(carpeta, "explorer"), True)
         Dim ejecutar = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
@@ -114,7 +114,7 @@ Public Class AdministracionTests
         Directory.Delete(carpeta, True)
     End Sub
 
-    ''' <summary>J19, J22: the ticked boxes "Adm. de Tareas siempre desactivado", "Instalar como
+    ''' <summary>The ticked boxes "Adm. de Tareas siempre desactivado", "Instalar como
     ''' Servicio" (here) and "Hamster II" (in a child, whose settings are its own) are applied again at
     ''' the next start.</summary>
     <Fact>
@@ -141,7 +141,7 @@ Public Class AdministracionTests
         End Try
     End Sub
 
-    ''' <summary>J20, in children since each ends the process: "Salir y Apagar" shuts down, closing
+    ''' <summary>In children, since each ends the process: "Salir y Apagar" shuts down, closing
     ''' the window restarts, Button26 only ends the program.</summary>
     <Fact>
     Public Sub Apagar_reiniciar_y_salir()
@@ -159,7 +159,7 @@ Public Class AdministracionTests
         Assert.Equal(antes, Traza())
     End Sub
 
-    ''' <summary>J21: Ingles switches the texts of Form1 and the other forms and is read back at the
+    ''' <summary>Ingles switches the texts of Form1 and the other forms and is read back at the
     ''' next start; Español switches back.</summary>
     <Fact>
     Public Sub Idioma_ingles_y_espanol()

@@ -1,9 +1,9 @@
-''' <summary>J4 (altausuario), J5 (listusu) and the J6 rules: refused log-ins, admin panels and
-''' the Timer7 time-out with aviso_ses. Cards 3000-3999.</summary>
+''' <summary>The new-user form (altausuario), the user list (listusu) and the log-in rules: refused
+''' log-ins, admin panels and the Timer7 time-out with aviso_ses. Cards 3000-3999.</summary>
 <Collection("BELREZA")>
 Public Class AltaListaSesionTests
 
-    ''' <summary>J4: Guardar Usuario stores the user and clears the form, showing the next code;
+    ''' <summary>Guardar Usuario stores the user and clears the form, showing the next code;
     ''' Cancelar closes it and the main window is usable again. It opens with no schedules too.</summary>
     <Fact>
     Public Sub Nuevo_usuario_se_guarda_y_el_formulario_queda_limpio()
@@ -31,7 +31,7 @@ Public Class AltaListaSesionTests
         UI(Sub() Assert.True(F.Form1.Enabled))
     End Sub
 
-    ''' <summary>J4 rules: an empty name and a card another user has are refused with a message;
+    ''' <summary>New-user rules: an empty name and a card another user has are refused with a message;
     ''' an empty card answered Yes gets the code padded to ten digits.</summary>
     <Fact>
     Public Sub Nuevo_usuario_reglas_de_nombre_y_tarjeta()
@@ -65,7 +65,7 @@ Public Class AltaListaSesionTests
         Assert.Equal(generada, Valor("SELECT n_tarjeta FROM usuarios WHERE nombre = 'Auto3'"))
     End Sub
 
-    ''' <summary>J5: the grid lists the user, a row click loads it (with no phone or e-mail), Modificar
+    ''' <summary>The grid lists the user, a row click loads it (with no phone or e-mail), Modificar
     ''' and Guardar store a new name, Exportar writes it to a CSV in c:\Informes, Borrar Usuario
     ''' deletes it after Yes.</summary>
     <Fact>
@@ -98,7 +98,7 @@ Public Class AltaListaSesionTests
         UI(Sub() Assert.True(F.Form1.Enabled))
     End Sub
 
-    ''' <summary>J6: an unknown card and a wrong password are refused with their warnings; the
+    ''' <summary>An unknown card and a wrong password are refused with their warnings; the
     ''' right password opens an administrator's session with the admin panels, which a plain user's
     ''' card read next takes away.</summary>
     <Fact>
@@ -137,7 +137,7 @@ Public Class AltaListaSesionTests
         Salir()
     End Sub
 
-    ''' <summary>J6: Timer7 shows aviso_ses at 50 seconds left and at the end closes the session
+    ''' <summary>Timer7 shows aviso_ses at 50 seconds left and at the end closes the session
     ''' with "Fin sesion exceso tiempo"; a plain user sees no admin panels.</summary>
     <Fact>
     Public Sub La_sesion_acaba_por_tiempo()

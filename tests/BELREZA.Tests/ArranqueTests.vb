@@ -1,7 +1,7 @@
 <Collection("BELREZA")>
 Public Class ArranqueTests
 
-    ''' <summary>J1-J3: after the trial and Crear BD, the second start connects, finds schema 1.18
+    ''' <summary>After the trial and Crear BD, the second start connects, finds schema 1.18
     ''' and counts the trial days.</summary>
     <Fact>
     Public Sub Primer_y_segundo_arranque()
@@ -16,7 +16,7 @@ Public Class ArranqueTests
            End Sub)
     End Sub
 
-    ''' <summary>J1's refusals: "Version de Prueba" with no e-mail, "Activar" with a wrong serial.</summary>
+    ''' <summary>Registration refusals: "Version de Prueba" with no e-mail, "Activar" with a wrong serial.</summary>
     <Fact>
     Public Sub Registro_rechaza_correo_vacio_y_serie_erronea()
         UI(Sub()
@@ -37,7 +37,7 @@ Public Class ArranqueTests
         Assert.Equal("", File.ReadAllText("c:/infoBELREZA/rDSC4.dp"))
     End Sub
 
-    ''' <summary>J1: a trial started more than 30 days ago disables Button1 and Button2.</summary>
+    ''' <summary>A trial started more than 30 days ago disables Button1 and Button2.</summary>
     <Fact>
     Public Sub Prueba_caducada_bloquea_los_botones()
         Dim copia = CopiaDeTrabajo()
@@ -45,7 +45,7 @@ Public Class ArranqueTests
         Assert.StartsWith("Fin de periodo de prueba.|False|", Hijo("estado", copia))
     End Sub
 
-    ''' <summary>J2: "Solo Memorizar Password" saves the connection files and creates nothing.</summary>
+    ''' <summary>"Solo Memorizar Password" saves the connection files and creates nothing.</summary>
     <Fact>
     Public Sub CrearBD_solo_memoriza_el_servidor()
         Dim copia = CopiaDeTrabajo()
@@ -54,7 +54,7 @@ Public Class ArranqueTests
         Assert.Equal(Clave, File.ReadAllText(copia & "/c:/infoBELREZA/PMR.DP"))
     End Sub
 
-    ''' <summary>J3: a database at 1.12, without what the steps 1.12-1.17 add, is upgraded at start:
+    ''' <summary>A database at 1.12, without what the steps 1.12-1.17 add, is upgraded at start:
     ''' while fichajes is still there the 1.16 step fails and the version reached stays stored, the
     ''' next start goes on from it; a new user then punches in and out with E/S and the user list
     ''' loads it.</summary>

@@ -5,7 +5,7 @@ Public Class DepartamentosHorariosTests
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(columna).Value)).ToList
     End Function
 
-    ''' <summary>J7: Añadir stores the department and lists it (grid, new-user form); a row click
+    ''' <summary>Añadir stores the department and lists it (grid, new-user form); a row click
     ''' and "Modificar Departamento" rename it.</summary>
     <Fact>
     Public Sub Departamento_se_anade_y_renombra()
@@ -27,7 +27,7 @@ Public Class DepartamentosHorariosTests
         Assert.Equal(1L, Valor("SELECT COUNT(*) FROM departamentos WHERE descripcion = 'Dep4001 Norte'"))
     End Sub
 
-    ''' <summary>J8: a section added under the department chosen in depsec is stored under that
+    ''' <summary>A section added under the department chosen in depsec is stored under that
     ''' list position and shown; a row click and "Modificar Seccion" rename it.</summary>
     <Fact>
     Public Sub Seccion_se_anade_y_renombra()
@@ -51,7 +51,7 @@ Public Class DepartamentosHorariosTests
         Assert.Equal(CStr(posicion), Valor("SELECT ndepartamento FROM secciones WHERE seccion = 'Sec4002 Caja'"))
     End Sub
 
-    ''' <summary>J9: "Guardar" on Nhorario stores the times and day flags under the number shown;
+    ''' <summary>"Guardar" on Nhorario stores the times and day flags under the number shown;
     ''' the new-user form lists that schedule.</summary>
     <Fact>
     Public Sub Horario_nuevo_se_guarda()
@@ -72,7 +72,7 @@ Public Class DepartamentosHorariosTests
         Assert.Contains(numero, lista)
     End Sub
 
-    ''' <summary>J9: listhorarios loads the chosen schedule, "Guardar Cambios" stores a changed time
+    ''' <summary>listhorarios loads the chosen schedule, "Guardar Cambios" stores a changed time
     ''' and day flag, and choosing it again shows them.</summary>
     <Fact>
     Public Sub Horario_se_lista_y_cambia()

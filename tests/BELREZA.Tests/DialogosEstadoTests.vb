@@ -1,9 +1,9 @@
-''' <summary>J22-J25: configuracion and the console, the backup and the database drop, the about box,
+''' <summary>The configuracion dialog and the console, the backup and the database drop, the about box,
 ''' help and registration, the status panel and the tray.</summary>
 <Collection("BELREZA")>
 Public Class DialogosEstadoTests
 
-    ''' <summary>J22: Button25's configuracion keeps CheckBox1 as the identificaciones setting and
+    ''' <summary>Button25's configuracion keeps CheckBox1 as the identificaciones setting and
     ''' CheckBox2 as Form1's CheckBox1; Ver Consola shows the button that opens consola with the hour
     ''' code, and a wrong code is refused.</summary>
     <Fact>
@@ -43,21 +43,21 @@ Public Class DialogosEstadoTests
         Assert.Contains("Consola Iniciada", log)
     End Sub
 
-    ''' <summary>J23: Button22's copia refuses an empty name, dumps BELREZA into the named file and says where; Button23 drops
+    ''' <summary>Button22's copia refuses an empty name, dumps BELREZA into the named file and says where; Button23 drops
     ''' the database and the fingerprint file only with the confirmation code, and ends the program. The database is then
     ''' restored from that copy.</summary>
     <Fact>
     Public Sub Copia_y_eliminar_base()
         AltaUsuario("Hugo 9501", "9501", admin:=True)
         Entrar("9501")
-        Dim dicho As New List(Of String), copia = "c:/Informes/h9b-copia.sql"
+        Dim dicho As New List(Of String), copia = "c:/Informes/copia-prueba.sql"
         UI(Sub()
                Cuando(Function() F.copia.Visible,
                       Sub()
                           F.copia.TextBox1.Text = ""
                           AceptarMensaje(dicho)
                           F.copia.Button1.PerformClick()
-                          F.copia.TextBox1.Text = "c:\Informes\h9b-copia.sql"
+                          F.copia.TextBox1.Text = "c:\Informes\copia-prueba.sql"
                           AceptarMensaje(dicho)
                           F.copia.Button1.PerformClick()
                           F.copia.Close()
@@ -68,7 +68,7 @@ Public Class DialogosEstadoTests
                Assert.Equal("Identificacion Erronea", Ultimo())
            End Sub)
         Assert.Equal("Introduzca Nombre de Archivo por favor", dicho(0))
-        Assert.Contains("c:\Informes\h9b-copia.sql", dicho(1))
+        Assert.Contains("c:\Informes\copia-prueba.sql", dicho(1))
         Assert.Contains("'9501'", File.ReadAllText(copia))
         Try
             ' In a child, since the drop ends the program with End; the fingerprint file goes with it.
@@ -86,7 +86,7 @@ Public Class DialogosEstadoTests
         Assert.Equal(1L, Valor("SELECT COUNT(*) FROM usuarios WHERE n_tarjeta = '9501'"))
     End Sub
 
-    ''' <summary>J24: the about box shows the versions Form1_Load set; Ayuda opens the help file in the viewer;
+    ''' <summary>The about box shows the versions Form1_Load set; Ayuda opens the help file in the viewer;
     ''' Registrar opens registro with the trial button off.</summary>
     <Fact>
     Public Sub Acerca_ayuda_y_registrar()
@@ -116,7 +116,7 @@ Public Class DialogosEstadoTests
         Assert.False(prueba)
     End Sub
 
-    ''' <summary>J25: Timer4 runs the clock; Timer2's CPU gauge shows the load of busy processors;
+    ''' <summary>Timer4 runs the clock; Timer2's CPU gauge shows the load of busy processors;
     ''' Listar lists the visible windows' titles; a double-click on the event list clears it for an
     ''' administrator only; the tray's Restaurar hides and shows the window.</summary>
     <Fact>

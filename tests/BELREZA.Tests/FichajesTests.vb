@@ -1,4 +1,4 @@
-''' <summary>Punch reports (J12-J14) and who is working now (J16, empleact), with cards 7000-7999.</summary>
+''' <summary>Punch reports and who is working now (empleact), with cards 7000-7999.</summary>
 <Collection("BELREZA")>
 Public Class FichajesTests
 
@@ -49,7 +49,7 @@ Public Class FichajesTests
         Return filas
     End Function
 
-    ''' <summary>J12: two users punch in and out; "Todos los usuarios" and today's dates list their
+    ''' <summary>Two users punch in and out; "Todos los usuarios" and today's dates list their
     ''' punches with Entrada/Salida, one chosen user lists only its own; "Exportar a Excel" writes
     ''' that list to a CSV in c:\Informes.</summary>
     <Fact>
@@ -84,7 +84,7 @@ Public Class FichajesTests
         Assert.StartsWith("Quique;", lineas(1))
     End Sub
 
-    ''' <summary>J13: a user logs in and out twice; "Buscar" lists each entry with its exit and the
+    ''' <summary>A user logs in and out twice; "Buscar" lists each entry with its exit and the
     ''' worked hours, and the totals. A user deleted before it leaves a gap in the ids.</summary>
     <Fact>
     Public Sub Fichajes_emparejados()
@@ -104,7 +104,7 @@ Public Class FichajesTests
         Assert.Matches("^Total Horas Trabajadas : 00:00:0\d$", total)
     End Sub
 
-    ''' <summary>J13, pairing: each entry pairs with the next exit; an entry with no exit after it
+    ''' <summary>Pairing: each entry pairs with the next exit; an entry with no exit after it
     ''' makes no row and adds no hours.</summary>
     <Fact>
     Public Sub Entrada_sin_salida_no_cuenta()
@@ -120,7 +120,7 @@ Public Class FichajesTests
         Assert.Equal("Total Horas Trabajadas : 04:30:00", total)
     End Sub
 
-    ''' <summary>J14: "Buscar" lists every user with the hours worked between the two dates.</summary>
+    ''' <summary>"Buscar" lists every user with the hours worked between the two dates.</summary>
     <Fact>
     Public Sub Fichajes_totales()
         Dim idt = AltaUsuario("Tere", "7021"), idu = AltaUsuario("Ulises", "7022")
@@ -137,7 +137,7 @@ Public Class FichajesTests
         Assert.Equal("2020-02-03", filas(0)("fecha_inicio"))
     End Sub
 
-    ''' <summary>J13 and J14: 100 days of 8 worked hours, more than a month's worth, add up to 800
+    ''' <summary>100 days of 8 worked hours, more than a month's worth, add up to 800
     ''' hours in both reports.</summary>
     <Fact>
     Public Sub Mas_de_un_mes_de_horas()
@@ -154,7 +154,7 @@ Public Class FichajesTests
         Assert.Equal("800:00:00", filas.Single(Function(r) r("codusuario") = CStr(id))("Horas_Trabajadas"))
     End Sub
 
-    ''' <summary>J16: a user in session is in the first list, one logged out in the second; once the
+    ''' <summary>A user in session is in the first list, one logged out in the second; once the
     ''' first logs out, "Actualizar" on the dialog as it was left moves it; "Cerrar" closes.</summary>
     <Fact>
     Public Sub Empleados_trabajando()

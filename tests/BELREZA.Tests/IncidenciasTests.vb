@@ -13,7 +13,7 @@ Public Class IncidenciasTests
            End Sub)
     End Sub
 
-    ''' <summary>J10: tipoinici shows the nine types; Guardar stores the renamed one.</summary>
+    ''' <summary>tipoinici shows the nine types; Guardar stores the renamed one.</summary>
     <Fact>
     Public Sub Renombrar_tipo()
         Dim antes = Valor("SELECT descripcion FROM tipos_incidencia WHERE id = 9"), visto As String = Nothing
@@ -32,7 +32,7 @@ Public Class IncidenciasTests
         Valor("UPDATE tipos_incidencia SET descripcion = @p0 WHERE id = 9", antes)
     End Sub
 
-    ''' <summary>J11: after "Añadir Incidencia" (or the tray's) each card log-in opens an incidence of
+    ''' <summary>After "Añadir Incidencia" (or the tray's) each card log-in opens an incidence of
     ''' the chosen type for that user; a later one closes it. Aceptar on the prompt entry is refused.</summary>
     <Fact>
     Public Sub Registrar_incidencia_con_tarjeta()
@@ -66,7 +66,7 @@ Public Class IncidenciasTests
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM fichajes WHERE codusuario IN (@p0, @p1)", ana, bea))
     End Sub
 
-    ''' <summary>J15: Buscar lists the user's incidences between the dates with their hours and the
+    ''' <summary>Buscar lists the user's incidences between the dates with their hours and the
     ''' total, in hours past 24 too; Exportar writes them to c:\Informes.</summary>
     <Fact>
     Public Sub Listado_y_exportar()
@@ -95,7 +95,7 @@ Public Class IncidenciasTests
         Assert.Contains(";Eva 6010;", File.ReadAllText(csv))
     End Sub
 
-    ''' <summary>J16: empleinci lists the open incidences; Actualizar lists them again.</summary>
+    ''' <summary>empleinci lists the open incidences; Actualizar lists them again.</summary>
     <Fact>
     Public Sub Empleados_en_incidencia()
         Dim lista As String() = Nothing

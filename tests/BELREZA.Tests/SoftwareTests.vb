@@ -1,7 +1,7 @@
 <Collection("BELREZA")>
 Public Class SoftwareTests
 
-    ''' <summary>J17: confisoftware adds xclock and xeyes and edits xeyes; a user with only xclock
+    ''' <summary>confisoftware adds xclock and xeyes and edits xeyes; a user with only xclock
     ''' sees only its slot; softN starts it once (punch), the slot's timer shows ventN, vent1 runs, CN kills it
     ''' (punch); a program quit by itself resets the slot; log-out closes a running one.</summary>
     <Fact>

@@ -1,7 +1,7 @@
 <Collection("BELREZA")>
 Public Class UsuariosTests
 
-    ''' <summary>J6: a card log-in shows the name and records "Inicio Sesion"; Button2 records
+    ''' <summary>A card log-in shows the name and records "Inicio Sesion"; Button2 records
     ''' "Fin sesion manual".</summary>
     <Fact>
     Public Sub Entrar_y_salir_con_tarjeta()
