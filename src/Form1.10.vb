@@ -39,9 +39,9 @@ Partial Public Class Form1
     Public Sub regincidencia()
         textcompro.Text = ""
         tipo = "Incidencia"
-        Dim Application As String
-        Dim computerUserName As String
-        Application = UserIdentify(computerUserName)
+        Dim result As String
+        Dim huella As String
+        result = UserIdentify(huella)
     End Sub
     Private Sub ListadoDeFichaesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListadoDeFichaesToolStripMenuItem.Click
         llenarusuarios()

@@ -296,7 +296,7 @@ Partial Public Class Form1
                 comando.CommandType = CommandType.Text
 
                 Dim reader As IDataReader
-                Dim inicio As String
+                Dim hora_final As String
                 Try
                     reader = comando.ExecuteReader()
                 Catch
@@ -307,14 +307,14 @@ Partial Public Class Form1
                 End Try
 
                 Do While reader.Read()
-                    inicio = ""
+                    hora_final = ""
                     Try
-                        ' inicio stays empty when Hora_final is NULL, because the failing cast is
+                        ' hora_final stays empty when Hora_final is NULL, because the failing cast is
                         ' swallowed. That empty value is what marks an absence as still open.
-                        inicio = reader("Hora_final")
+                        hora_final = reader("Hora_final")
                     Catch
                     End Try
-                    If inicio = "" Then
+                    If hora_final = "" Then
                         ' DBCon holds the open outer reader, so the type lookup runs on DBCon2.
                         If Not (DBCon2 Is Nothing) Then
                             DBCon2.Close()
@@ -374,34 +374,34 @@ Partial Public Class Form1
     Sub insertnhorario()
         ' Integers start at 0, so an unchecked day is stored as "0" and a checked one as "1".
         ' showdatahorarios ticks the box only for 1.
-        Dim visible0 As Integer
-        Dim visible1 As Integer
-        Dim visible2 As Integer
-        Dim visible3 As Integer
-        Dim visible4 As Integer
-        Dim visible5 As Integer
-        Dim visible6 As Integer
+        Dim valelab0 As Integer
+        Dim valelab1 As Integer
+        Dim valelab2 As Integer
+        Dim valelab3 As Integer
+        Dim valelab4 As Integer
+        Dim valelab5 As Integer
+        Dim valelab6 As Integer
         With Nhorario
             If .labo_0.Checked = True Then
-                visible0 = 1
+                valelab0 = 1
             End If
             If .labo_1.Checked = True Then
-                visible1 = 1
+                valelab1 = 1
             End If
             If .labo_2.Checked = True Then
-                visible2 = 1
+                valelab2 = 1
             End If
             If .labo_3.Checked = True Then
-                visible3 = 1
+                valelab3 = 1
             End If
             If .labo_4.Checked = True Then
-                visible4 = 1
+                valelab4 = 1
             End If
             If .labo_5.Checked = True Then
-                visible5 = 1
+                valelab5 = 1
             End If
             If .labo_6.Checked = True Then
-                visible6 = 1
+                valelab6 = 1
             End If
 
 
@@ -418,37 +418,37 @@ Partial Public Class Form1
             comando.Parameters.AddWithValue("@LHS1", .hsal1_0.Text)
             comando.Parameters.AddWithValue("@LHE2", .hentr2_0.Text)
             comando.Parameters.AddWithValue("@LHS2", .hsal2_0.Text)
-            comando.Parameters.AddWithValue("@LL", CStr(visible0))
+            comando.Parameters.AddWithValue("@LL", CStr(valelab0))
             comando.Parameters.AddWithValue("@MHE1", .hentr1_1.Text)
             comando.Parameters.AddWithValue("@MHS1", .hsal1_1.Text)
             comando.Parameters.AddWithValue("@MHE2", .hentr2_1.Text)
             comando.Parameters.AddWithValue("@MHS2", .hsal2_1.Text)
-            comando.Parameters.AddWithValue("@ML", CStr(visible1))
+            comando.Parameters.AddWithValue("@ML", CStr(valelab1))
             comando.Parameters.AddWithValue("@XHE1", .hentr1_2.Text)
             comando.Parameters.AddWithValue("@XHS1", .hsal1_2.Text)
             comando.Parameters.AddWithValue("@XHE2", .hentr2_2.Text)
             comando.Parameters.AddWithValue("@XHS2", .hsal2_2.Text)
-            comando.Parameters.AddWithValue("@XL", CStr(visible2))
+            comando.Parameters.AddWithValue("@XL", CStr(valelab2))
             comando.Parameters.AddWithValue("@JHE1", .hentr1_3.Text)
             comando.Parameters.AddWithValue("@JHS1", .hsal1_3.Text)
             comando.Parameters.AddWithValue("@JHE2", .hentr2_3.Text)
             comando.Parameters.AddWithValue("@JHS2", .hsal2_3.Text)
-            comando.Parameters.AddWithValue("@JL", CStr(visible3))
+            comando.Parameters.AddWithValue("@JL", CStr(valelab3))
             comando.Parameters.AddWithValue("@VHE1", .hentr1_4.Text)
             comando.Parameters.AddWithValue("@VHS1", .hsal1_4.Text)
             comando.Parameters.AddWithValue("@VHE2", .hentr2_4.Text)
             comando.Parameters.AddWithValue("@VHS2", .hsal2_4.Text)
-            comando.Parameters.AddWithValue("@VL", CStr(visible4))
+            comando.Parameters.AddWithValue("@VL", CStr(valelab4))
             comando.Parameters.AddWithValue("@SHE1", .hentr1_5.Text)
             comando.Parameters.AddWithValue("@SHS1", .hsal1_5.Text)
             comando.Parameters.AddWithValue("@SHE2", .hentr2_5.Text)
             comando.Parameters.AddWithValue("@SHS2", .hsal2_5.Text)
-            comando.Parameters.AddWithValue("@SL", CStr(visible5))
+            comando.Parameters.AddWithValue("@SL", CStr(valelab5))
             comando.Parameters.AddWithValue("@DHE1", .hentr1_6.Text)
             comando.Parameters.AddWithValue("@DHS1", .hsal1_6.Text)
             comando.Parameters.AddWithValue("@DHE2", .hentr2_6.Text)
             comando.Parameters.AddWithValue("@DHS2", .hsal2_6.Text)
-            comando.Parameters.AddWithValue("@DL", CStr(visible6))
+            comando.Parameters.AddWithValue("@DL", CStr(valelab6))
             comando.CommandType = CommandType.Text
             comando.Connection = DBCon
             comando.ExecuteNonQuery()

@@ -498,7 +498,7 @@ Partial Public Class Form1
     ''' a second copy.
     ''' </summary>
     Private Sub soft2_Click(sender As Object, e As EventArgs) Handles soft2.Click
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np2.Text)
@@ -507,7 +507,7 @@ Partial Public Class Form1
                 Try
 
                     ' Finding at least one matching process is enough to block the launch.
-                    nuevo = True
+                    encontrado = True
 
                 Catch
 
@@ -517,7 +517,7 @@ Partial Public Class Form1
         Catch
 
         End Try
-        If nuevo = False Then
+        If encontrado = False Then
 
             ' The start is logged before Shell runs.
             accion.Text = "Inicio programa " & np2.Text
@@ -536,7 +536,7 @@ Partial Public Class Form1
     ''' Same as soft2_Click, for slot 3.
     ''' </summary>
     Private Sub soft3_Click(sender As Object, e As EventArgs) Handles soft3.Click
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np3.Text)
@@ -544,7 +544,7 @@ Partial Public Class Form1
             For Each proceso In aProcesses
                 Try
 
-                    nuevo = True
+                    encontrado = True
 
                 Catch
 
@@ -554,7 +554,7 @@ Partial Public Class Form1
         Catch
 
         End Try
-        If nuevo = False Then
+        If encontrado = False Then
 
 
             accion.Text = "Inicio programa " & np3.Text
@@ -568,7 +568,7 @@ Partial Public Class Form1
     ''' Same as soft2_Click, for slot 4.
     ''' </summary>
     Private Sub soft4_Click(sender As Object, e As EventArgs) Handles soft4.Click
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np4.Text)
@@ -576,7 +576,7 @@ Partial Public Class Form1
             For Each proceso In aProcesses
                 Try
 
-                    nuevo = True
+                    encontrado = True
 
                 Catch
 
@@ -586,7 +586,7 @@ Partial Public Class Form1
         Catch
 
         End Try
-        If nuevo = False Then
+        If encontrado = False Then
 
 
             accion.Text = "Inicio programa " & np4.Text
@@ -600,7 +600,7 @@ Partial Public Class Form1
     ''' Same as soft2_Click, for slot 5.
     ''' </summary>
     Private Sub soft5_Click(sender As Object, e As EventArgs) Handles soft5.Click
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np5.Text)
@@ -608,7 +608,7 @@ Partial Public Class Form1
             For Each proceso In aProcesses
                 Try
 
-                    nuevo = True
+                    encontrado = True
 
                 Catch
 
@@ -618,7 +618,7 @@ Partial Public Class Form1
         Catch
 
         End Try
-        If nuevo = False Then
+        If encontrado = False Then
 
 
             accion.Text = "Inicio programa " & np5.Text
@@ -657,7 +657,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np1.Text)
@@ -667,7 +667,7 @@ Partial Public Class Form1
 
                 Try
 
-                    nuevo = True
+                    encontrado = True
                     vent1.Visible = True
                     vent1.Text = Mid(soft1.Text, 1, 20)
                 Catch
@@ -678,7 +678,7 @@ Partial Public Class Form1
         Catch
 
         End Try
-        If nuevo = False Then
+        If encontrado = False Then
 
             vent1.Visible = False
             C1.Visible = False
@@ -708,7 +708,7 @@ Partial Public Class Form1
     ''' without any log entry.
     ''' </summary>
     Private Sub Timer8_Tick(sender As Object, e As EventArgs) Handles Timer8.Tick
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np2.Text)
@@ -718,7 +718,7 @@ Partial Public Class Form1
 
                 Try
 
-                    nuevo = True
+                    encontrado = True
                     vent2.Visible = True
                     ' Mid returns at most 20 characters, and the whole text when it is shorter.
                     vent2.Text = Mid(soft2.Text, 1, 20)
@@ -731,7 +731,7 @@ Partial Public Class Form1
 
         End Try
         ' The reset matches cerra_p2, except that no Kill is needed.
-        If nuevo = False Then
+        If encontrado = False Then
 
             vent2.Visible = False
             C2.Visible = False
@@ -747,7 +747,7 @@ Partial Public Class Form1
     ''' Same as Timer8_Tick, for slot 3.
     ''' </summary>
     Private Sub Timer9_Tick(sender As Object, e As EventArgs) Handles Timer9.Tick
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np3.Text)
@@ -757,7 +757,7 @@ Partial Public Class Form1
 
                 Try
 
-                    nuevo = True
+                    encontrado = True
                     vent3.Visible = True
                     vent3.Text = Mid(soft3.Text, 1, 20)
                 Catch
@@ -768,7 +768,7 @@ Partial Public Class Form1
         Catch
 
         End Try
-        If nuevo = False Then
+        If encontrado = False Then
 
             vent3.Visible = False
             C3.Visible = False
@@ -785,7 +785,7 @@ Partial Public Class Form1
     ''' Same as Timer8_Tick, for slot 4.
     ''' </summary>
     Private Sub Timer10_Tick(sender As Object, e As EventArgs) Handles Timer10.Tick
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np4.Text)
@@ -795,7 +795,7 @@ Partial Public Class Form1
 
                 Try
 
-                    nuevo = True
+                    encontrado = True
                     vent4.Visible = True
                     vent4.Text = Mid(soft4.Text, 1, 20)
                 Catch
@@ -806,7 +806,7 @@ Partial Public Class Form1
         Catch
 
         End Try
-        If nuevo = False Then
+        If encontrado = False Then
 
             vent4.Visible = False
             C4.Visible = False
@@ -823,7 +823,7 @@ Partial Public Class Form1
     ''' Same as Timer8_Tick, for slot 5.
     ''' </summary>
     Private Sub Timer11_Tick(sender As Object, e As EventArgs) Handles Timer11.Tick
-        Dim nuevo As Boolean = False
+        Dim encontrado As Boolean = False
         Try
 
             Dim aProcesses As Process() = Process.GetProcessesByName(np5.Text)
@@ -833,7 +833,7 @@ Partial Public Class Form1
 
                 Try
 
-                    nuevo = True
+                    encontrado = True
                     vent5.Visible = True
                     vent5.Text = Mid(soft5.Text, 1, 20)
                 Catch
@@ -844,7 +844,7 @@ Partial Public Class Form1
         Catch
 
         End Try
-        If nuevo = False Then
+        If encontrado = False Then
 
             vent5.Visible = False
             C5.Visible = False

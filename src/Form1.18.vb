@@ -9,7 +9,7 @@ Partial Public Class Form1
 
 
     Private Sub soft10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soft10.Click
-        Dim primera_vez As Boolean = False
+        Dim encontrado As Boolean = False
 
         Try
             ' Only checks whether a process with this name, given without ".exe", is already
@@ -17,7 +17,7 @@ Partial Public Class Form1
             ' copy.
             For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np10.Text)
                 Try
-                    primera_vez = True
+                    encontrado = True
                 Catch
                 End Try
             Next
@@ -26,7 +26,7 @@ Partial Public Class Form1
 
         ' The action is written against the code in textcompro before the program is launched. The
         ' close button is shown only after Shell returns.
-        If (primera_vez = False) Then
+        If (encontrado = False) Then
             accion.Text = "Inicio programa " & np10.Text
             anotar_fichaje(textcompro.Text, accion.Text)
             Shell(rut10.Text, AppWinStyle.MaximizedFocus)
@@ -38,19 +38,19 @@ Partial Public Class Form1
     ''' Same running check, log entry and launch as soft10_Click, for slot 11.
     ''' </summary>
     Private Sub soft11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soft11.Click
-        Dim primera_vez As Boolean = False
+        Dim encontrado As Boolean = False
 
         Try
             For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np11.Text)
                 Try
-                    primera_vez = True
+                    encontrado = True
                 Catch
                 End Try
             Next
         Catch
         End Try
 
-        If (primera_vez = False) Then
+        If (encontrado = False) Then
             accion.Text = "Inicio programa " & np11.Text
             anotar_fichaje(textcompro.Text, accion.Text)
             Shell(rut11.Text, AppWinStyle.MaximizedFocus)
@@ -62,19 +62,19 @@ Partial Public Class Form1
     ''' Same as soft10_Click, for slot 12.
     ''' </summary>
     Private Sub soft12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soft12.Click
-        Dim primera_vez As Boolean = False
+        Dim encontrado As Boolean = False
 
         Try
             For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np12.Text)
                 Try
-                    primera_vez = True
+                    encontrado = True
                 Catch
                 End Try
             Next
         Catch
         End Try
 
-        If (primera_vez = False) Then
+        If (encontrado = False) Then
             accion.Text = "Inicio programa " & np12.Text
             anotar_fichaje(textcompro.Text, accion.Text)
             Shell(rut12.Text, AppWinStyle.MaximizedFocus)
@@ -86,19 +86,19 @@ Partial Public Class Form1
     ''' Same as soft10_Click, for slot 13.
     ''' </summary>
     Private Sub soft13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soft13.Click
-        Dim primera_vez As Boolean = False
+        Dim encontrado As Boolean = False
 
         Try
             For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np13.Text)
                 Try
-                    primera_vez = True
+                    encontrado = True
                 Catch
                 End Try
             Next
         Catch
         End Try
 
-        If (primera_vez = False) Then
+        If (encontrado = False) Then
             accion.Text = "Inicio programa " & np13.Text
             anotar_fichaje(textcompro.Text, accion.Text)
             Shell(rut13.Text, AppWinStyle.MaximizedFocus)
@@ -111,19 +111,19 @@ Partial Public Class Form1
     ''' Same as soft10_Click, for slot 14.
     ''' </summary>
     Private Sub soft14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soft14.Click
-        Dim primera_vez As Boolean = False
+        Dim encontrado As Boolean = False
 
         Try
             For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np14.Text)
                 Try
-                    primera_vez = True
+                    encontrado = True
                 Catch
                 End Try
             Next
         Catch
         End Try
 
-        If (primera_vez = False) Then
+        If (encontrado = False) Then
             accion.Text = "Inicio programa " & np14.Text
             anotar_fichaje(textcompro.Text, accion.Text)
             Shell(rut14.Text, AppWinStyle.MaximizedFocus)
@@ -135,19 +135,19 @@ Partial Public Class Form1
     ''' Same as soft10_Click, for slot 15.
     ''' </summary>
     Private Sub soft15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soft15.Click
-        Dim primera_vez As Boolean = False
+        Dim encontrado As Boolean = False
 
         Try
             For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np15.Text)
                 Try
-                    primera_vez = True
+                    encontrado = True
                 Catch
                 End Try
             Next
         Catch
         End Try
 
-        If (primera_vez = False) Then
+        If (encontrado = False) Then
             accion.Text = "Inicio programa " & np15.Text
             anotar_fichaje(textcompro.Text, accion.Text)
             Shell(rut15.Text, AppWinStyle.MaximizedFocus)
@@ -159,19 +159,19 @@ Partial Public Class Form1
     ''' Same as soft10_Click, for slot 16.
     ''' </summary>
     Private Sub soft16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soft16.Click
-        Dim primera_vez As Boolean = False
+        Dim encontrado As Boolean = False
 
         Try
             For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np16.Text)
                 Try
-                    primera_vez = True
+                    encontrado = True
                 Catch
                 End Try
             Next
         Catch
         End Try
 
-        If (primera_vez = False) Then
+        If (encontrado = False) Then
             accion.Text = "Inicio programa " & np16.Text
             anotar_fichaje(textcompro.Text, accion.Text)
             Shell(rut16.Text, AppWinStyle.MaximizedFocus)

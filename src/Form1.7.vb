@@ -319,9 +319,9 @@ Partial Public Class Form1
             ' which converts to 0 and selects Spanish. A missing folder or non-numeric text ends
             ' in the Catch with the menus unchanged.
             Dim archio As FileStream = File.Open(idio, FileMode.OpenOrCreate, FileAccess.Read)
-            Dim escribe As StreamReader = New StreamReader(archio)
-            idioma = escribe.ReadLine()
-            escribe.Close()
+            Dim lector As StreamReader = New StreamReader(archio)
+            idioma = lector.ReadLine()
+            lector.Close()
             If idioma = 0 Then
                 EspañolToolStripMenuItem.CheckState = CheckState.Checked
                 InglesToolStripMenuItem.CheckState = CheckState.Unchecked

@@ -48,7 +48,7 @@ Partial Public Class Form1
                 Exit Function
             End Try
 
-            Dim acatont As Integer
+            Dim idusuario As Integer
 
 NCLASE:
 
@@ -74,14 +74,14 @@ NCLASE:
             Dim pelnevex15 As String
             Dim pelnevex16 As String
 
-            Dim subsistema As Integer
+            Dim administrador As Integer
             If MyDataReader3.Read = True Then
 
 
-                acatont = CInt(MyDataReader3("id"))
-                textcompro.Text = acatont
+                idusuario = CInt(MyDataReader3("id"))
+                textcompro.Text = idusuario
                 textcompro2.Text = CStr(MyDataReader3("Nombre"))
-                subsistema = CInt(MyDataReader3("administrador"))
+                administrador = CInt(MyDataReader3("administrador"))
 
 
                 pelnevex1 = CStr(MyDataReader3("ap1"))
@@ -132,7 +132,7 @@ NCLASE:
 
                 'aqui va lo de la anotacion en la BD.
 
-                anotar_fichaje(CStr(acatont), accion.Text)
+                anotar_fichaje(CStr(idusuario), accion.Text)
 
             Else
                 GoTo actuar
@@ -241,7 +241,7 @@ NCLASE:
             GroupBox7.Visible = True
 
 
-            If subsistema = 1 Then
+            If administrador = 1 Then
 
                 es_admin = True
                 GroupBox6.Visible = True
@@ -469,7 +469,7 @@ actuar:
 
             Dim ap_m As String
             Dim visita As String
-            Dim usuario As String
+            Dim activo As String
             Dim infoC As String
             Dim infoD As String
             Dim infoA As String
@@ -493,10 +493,10 @@ actuar:
 
             If .CheckBox1.Checked = True Then
 
-                usuario = 1
+                activo = 1
 
             Else
-                usuario = 0
+                activo = 0
             End If
 
             If .ap1.Checked = True Then
@@ -618,10 +618,10 @@ actuar:
 
             If .CheckBox1.Checked = True Then
 
-                usuario = 1
+                activo = 1
 
             Else
-                usuario = 0
+                activo = 0
             End If
 
             If .CheckBox2.Checked = True Then
@@ -656,7 +656,7 @@ actuar:
 
                     Dim xi As Integer
 
-                    xi = CInt(i - 1)
+                    xi = i - 1
                     Dim varp As String
                     varp = Mid(.seccionalta.SelectedItem.ToString, 1, xi)
 
@@ -679,7 +679,7 @@ seca:
             DBCmd2.Parameters.AddWithValue("@ANACIMIENTO", .ANACIMIENTOALTA.Text)
             DBCmd2.Parameters.AddWithValue("@CARGO", .CARGOALTA.Text)
             DBCmd2.Parameters.AddWithValue("@INFOEXTRA", .INFOEXTRAALTA.Text)
-            DBCmd2.Parameters.AddWithValue("@ACTIVO", usuario)
+            DBCmd2.Parameters.AddWithValue("@ACTIVO", activo)
             DBCmd2.Parameters.AddWithValue("@ap1", soft1)
             DBCmd2.Parameters.AddWithValue("@ap2", soft2)
             DBCmd2.Parameters.AddWithValue("@ap3", soft3)
