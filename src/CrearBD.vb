@@ -955,7 +955,7 @@ SOLOPASS:
         Form1.Timer3.Enabled = False
         Shell("explorer.exe")
 
-        Form1.Grabar_Registro("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\System\" & "DisableTaskmgr", CInt("0"))
+        Form1.Grabar_Registro(Form1.RAMA_REGISTRO, 0)
         End
         Me.Close()
     End Sub

@@ -276,9 +276,6 @@ Partial Public Class Form1
 
             End If
 
-            Dim date_as_object3 As Object = Now
-            Dim selectedDate3 As Date = date_as_object3
-            Dim formattedDate3 As String = Format(selectedDate3.Date, "yyyy/MM/dd")
             Dim nom As String
             Dim nom1 As String
 

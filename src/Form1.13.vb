@@ -8,7 +8,6 @@ Imports System.Web.HttpUtility
 Imports System.Drawing.Image
 Imports System.Drawing.Drawing2D
 Imports System.Management
-Imports System.dataGridView
 Imports System.Drawing.Printing
 Imports System.Exception
 Imports System.IO
@@ -113,7 +112,7 @@ Partial Public Class Form1
 
     End Function
 
-    Private Sub AcercaDeDSCetailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeDCPRetailToolStripMenuItem.Click
+    Private Sub AcercaDeDCPRetailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeDCPRetailToolStripMenuItem.Click
 
     End Sub
 
@@ -167,11 +166,11 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Writes every grid row to a semicolon-separated CSV under c:\Informes, then opens it with its
-    ''' associated program. In this code columnas holds the row count and filas the column count.
+    ''' associated program.
     ''' </summary>
     Function Exportar(ByVal datgr As DataGridView)
-        Dim columnas As Object = datgr.RowCount
-        Dim filas As Object = datgr.ColumnCount
+        Dim filas As Object = datgr.RowCount
+        Dim columnas As Object = datgr.ColumnCount
 
         Dim ruta_final As String
         Dim fecha_informe As String
@@ -201,7 +200,7 @@ Partial Public Class Form1
         Dim fichero As Stream
         fichero = File.OpenWrite(ruta_final)
         Dim escritor As StreamWriter = New StreamWriter(fichero, System.Text.Encoding.UTF8)
-        For x As Object = 0 To filas - 1
+        For x As Object = 0 To columnas - 1
 
             temp = temp & datgr.Columns.Item(x).Name & ";"
 
@@ -212,8 +211,8 @@ Partial Public Class Form1
         temp = Mid(temp, 1, temp.ToString.Length - 1)
         escritor.WriteLine(temp)
         temp = Nothing
-        For j = 0 To columnas - 1
-            For k = 0 To filas - 1
+        For j = 0 To filas - 1
+            For k = 0 To columnas - 1
                 ' Item takes the column index first and the row index second.
                 temp = temp & datgr.Item(k, j).Value & ";"
             Next
@@ -434,16 +433,16 @@ Partial Public Class Form1
             Dim tt
             tt = Fix(tI / 16)
             If tt > -1 And tt < 10 Then
-                hdTemp = hdTemp & New String(CType(Chr(tt + 48), Char), 1)
+                hdTemp = hdTemp & New String(Chr(tt + 48), 1)
             ElseIf tt > 9 And tt < 16 Then
-                hdTemp = hdTemp & New String(CType(Chr(tt + 55), Char), 1)
+                hdTemp = hdTemp & New String(Chr(tt + 55), 1)
             End If
 
             tI = Fix(tI Mod 16)
             If tI > -1 And tI < 10 Then
-                hdTemp = hdTemp & New String(CType(Chr(tI + 48), Char), 1)
+                hdTemp = hdTemp & New String(Chr(tI + 48), 1)
             ElseIf tI > 9 And tI < 16 Then
-                hdTemp = hdTemp & New String(CType(Chr(tI + 55), Char), 1)
+                hdTemp = hdTemp & New String(Chr(tI + 55), 1)
             End If
 
             hdTemp = hdTemp & " "

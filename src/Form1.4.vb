@@ -15,10 +15,10 @@ Partial Public Class Form1
         If (hwnd <> Form1.Handle) AndAlso (IsWindowVisible(hwnd)) Then
             lParent = GetParent(hwnd)
             If lParent = 0 Then
-                ' GetWindow with 4 (GW_OWNER) returns 0 when the window has no owner, so bRet is
+                ' GetWindow with GW_OWNER returns 0 when the window has no owner, so bRet is
                 ' True for unowned windows.
-                bRet = GetWindow(hwnd, 4) = 0
-                lExStyle = GetWindowInteger(hwnd, GWL_EXSTYLE)
+                bRet = GetWindow(hwnd, GW_OWNER) = 0
+                lExStyle = GetWindowLong(hwnd, GWL_EXSTYLE)
                 'If not a toolwindow and WS_EX_APPWINDOW is set or
                 'not a toolwindow and it's owner is the desktop,
                 If (((lExStyle And WS_EX_TOOLWINDOW) = 0) And bRet) Or _

@@ -213,7 +213,7 @@ Partial Public Class Form1
     Public Const GW_OWNER As Integer = 4
     Public Const GWL_HWNDPARENT As Integer = (-8)
     ''' <summary>
-    ''' Read with GetWindowInteger (GetWindowLongA), -20 gives the extended style. WS_EX_TOOLWINDOW
+    ''' Read with GetWindowLong (GetWindowLongA), -20 gives the extended style. WS_EX_TOOLWINDOW
     ''' keeps a window off the taskbar and out of Alt+Tab, while WS_EX_APPWINDOW forces it onto the
     ''' taskbar even when owned.
     ''' </summary>
@@ -235,7 +235,7 @@ Partial Public Class Form1
     Public Declare Function GetForegroundWindow Lib "user32" () As Integer
     Public Declare Function GetParent Lib "user32" (ByVal hwnd As Integer) As Integer
     Public Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, ByVal wCmd As Integer) As Integer
-    Public Declare Function GetWindowInteger Lib "user32" Alias "GetWindowLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer) As Integer
+    Public Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer) As Integer
     Public Declare Function GetWindowText Lib "user32" Alias "GetWindowTextA" (ByVal hwnd As Integer, ByVal lpString As String, ByVal cch As Integer) As Integer
     Public Declare Function IsWindowVisible Lib "user32" (ByVal hwnd As Integer) As Integer
 
