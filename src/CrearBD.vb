@@ -904,8 +904,8 @@ SOLOPASS:
         Try
             Dim contenido As String
             contenido = pass.Text
-            Dim x = File.Open(Form1.FRUTA, FileMode.OpenOrCreate, FileAccess.Write)
-            Dim SW As New StreamWriter(x)
+            Dim fs = File.Open(Form1.FRUTA, FileMode.OpenOrCreate, FileAccess.Write)
+            Dim SW As New StreamWriter(fs)
             SW.Write(contenido)
             Form1.password.Text = pass.Text
             Form1.PASS = pass.Text
@@ -924,8 +924,8 @@ SOLOPASS:
         Try
             Dim contenido As String
             contenido = serv.Text
-            Dim x = File.Open(Form1.sRUTA, FileMode.OpenOrCreate, FileAccess.Write)
-            Dim SW As New StreamWriter(x)
+            Dim fs = File.Open(Form1.sRUTA, FileMode.OpenOrCreate, FileAccess.Write)
+            Dim SW As New StreamWriter(fs)
             SW.Write(contenido)
             Form1.server.Text = serv.Text
             SW.Close()
@@ -942,8 +942,8 @@ SOLOPASS:
         Try
             Dim contenido As String
             contenido = rut.Text
-            Dim x = File.Open(Form1.hRUTA, FileMode.OpenOrCreate, FileAccess.Write)
-            Dim SW As New StreamWriter(x)
+            Dim fs = File.Open(Form1.hRUTA, FileMode.OpenOrCreate, FileAccess.Write)
+            Dim SW As New StreamWriter(fs)
             SW.Write(contenido)
             Form1.ruta_huellas.Text = rut.Text
             SW.Close()

@@ -15,7 +15,7 @@ Partial Public Class Form1
             ' Only checks whether a process with this name, given without ".exe", is already
             ' running. If one is, the click does nothing, so this handler never starts a second
             ' copy.
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np10.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np10.Text)
                 Try
                     encontrado = True
                 Catch
@@ -41,7 +41,7 @@ Partial Public Class Form1
         Dim encontrado As Boolean = False
 
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np11.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np11.Text)
                 Try
                     encontrado = True
                 Catch
@@ -65,7 +65,7 @@ Partial Public Class Form1
         Dim encontrado As Boolean = False
 
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np12.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np12.Text)
                 Try
                     encontrado = True
                 Catch
@@ -89,7 +89,7 @@ Partial Public Class Form1
         Dim encontrado As Boolean = False
 
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np13.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np13.Text)
                 Try
                     encontrado = True
                 Catch
@@ -114,7 +114,7 @@ Partial Public Class Form1
         Dim encontrado As Boolean = False
 
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np14.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np14.Text)
                 Try
                     encontrado = True
                 Catch
@@ -138,7 +138,7 @@ Partial Public Class Form1
         Dim encontrado As Boolean = False
 
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np15.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np15.Text)
                 Try
                     encontrado = True
                 Catch
@@ -162,7 +162,7 @@ Partial Public Class Form1
         Dim encontrado As Boolean = False
 
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np16.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np16.Text)
                 Try
                     encontrado = True
                 Catch
@@ -183,12 +183,12 @@ Partial Public Class Form1
         Try
             ' Every running process with this name is killed, with one log entry for each. If none
             ' is running, nothing is logged and the slot's controls stay as they are.
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np16.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np16.Text)
                 accion.Text = "Fin programa " & np16.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
                 ' The slot reset below runs inside the loop after Kill. If Kill throws, the Catch
                 ' ends the loop and the rest of the reset is skipped.
-                asc.Kill()
+                proceso.Kill()
                 vent16.Visible = False
                 c16.Visible = False
                 ' tsoft16 is set back to 0, and aviso16 is taken off top-most and hidden along
@@ -207,10 +207,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c6.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np6.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np6.Text)
                 accion.Text = "Fin programa " & np6.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent6.Visible = False
                 c6.Visible = False
                 tsoft6 = 0
@@ -227,10 +227,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c7.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np7.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np7.Text)
                 accion.Text = "Fin programa " & np7.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent7.Visible = False
                 c7.Visible = False
                 tsoft7 = 0
@@ -247,10 +247,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c8.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np8.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np8.Text)
                 accion.Text = "Fin programa " & np8.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent8.Visible = False
                 c8.Visible = False
                 tsoft8 = 0
@@ -267,10 +267,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c9.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np9.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np9.Text)
                 accion.Text = "Fin programa " & np9.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent9.Visible = False
                 c9.Visible = False
                 tsoft9 = 0
@@ -287,10 +287,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c10.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np10.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np10.Text)
                 accion.Text = "Fin programa " & np10.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent10.Visible = False
                 c10.Visible = False
                 tsoft10 = 0
@@ -307,10 +307,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c11.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np11.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np11.Text)
                 accion.Text = "Fin programa " & np11.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent11.Visible = False
                 c11.Visible = False
                 tsoft11 = 0
@@ -327,10 +327,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c12.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np12.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np12.Text)
                 accion.Text = "Fin programa " & np12.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent12.Visible = False
                 c12.Visible = False
                 tsoft12 = 0
@@ -347,10 +347,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c13.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np13.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np13.Text)
                 accion.Text = "Fin programa " & np13.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent13.Visible = False
                 c13.Visible = False
                 tsoft13 = 0
@@ -367,10 +367,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c14.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np14.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np14.Text)
                 accion.Text = "Fin programa " & np14.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent14.Visible = False
                 c14.Visible = False
                 tsoft14 = 0
@@ -387,10 +387,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub c15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c15.Click
         Try
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np15.Text)
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName(np15.Text)
                 accion.Text = "Fin programa " & np15.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                asc.Kill()
+                proceso.Kill()
                 vent15.Visible = False
                 c15.Visible = False
                 tsoft15 = 0
@@ -539,8 +539,8 @@ Partial Public Class Form1
         Try
             ' Kills every process named BELREZA, which can include this application itself. End then
             ' stops the program at once without raising FormClosing or FormClosed.
-            For Each asc As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName("BELREZA")
-                asc.Kill()
+            For Each proceso As System.Diagnostics.Process In System.Diagnostics.Process.GetProcessesByName("BELREZA")
+                proceso.Kill()
             Next
 
         Catch
